@@ -1,0 +1,102 @@
+Public Class Form1
+
+    Private Sub btnAddCanMessage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddCanMessage.Click
+        Dim CanMsg As New CanMessage
+        CanMsg.ID = txtID.Text
+        CanMsg.StrMessage = txtMessage.Text
+        CanMsg.Loops = txtLoops.Text
+        ' The Collection is one-based, and keying each entry by its position keeps keys in step
+        ' with indexes while items are added or removed only at the end.
+        Module1.cCanMessages.Add(CanMsg, Convert.ToString(Module1.cCanMessages.Count + 1))
+        lstMessages.Items.Add(CanMsg.ID & " " & CanMsg.StrMessage)
+    End Sub
+
+    Private Sub btnClearMessages_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClearMessages.Click
+        Module1.cCanMessages.Clear()
+        lstMessages.Items.Clear()
+    End Sub
+
+    Private Sub btnRemoveLastMessage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveLastMessage.Click
+        ' An integer argument removes by one-based index, so Count is the last message.
+        Module1.cCanMessages.Remove(Module1.cCanMessages.Count)
+        lstMessages.Items.RemoveAt(lstMessages.Items.Count - 1)
+
+    End Sub
+
+
+    Private Sub btnTransmit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTransmit.Click
+
+        Dim Tmr As New Timer
+        Tmr.Tag = txtTime.Text
+        ' A one-millisecond first interval sends the first message almost at once; later intervals
+        ' come from each message's delay.
+        Tmr.Interval = 1
+        AddHandler Tmr.Tick, AddressOf OnSendMessageTimerTick
+        Tmr.Start()
+        Me.btnTransmit.Enabled = False
+        Me.btnStop.Enabled = True
+        Me.lstMessages.Enabled = False
+    End Sub
+    Dim iMsgSelectIndex As Integer
+    Dim iLoopsCompleted As Integer
+    Dim iAggregateTime As Integer
+
+    Private Sub OnSendMessageTimerTick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Tmr As Timer = CType(sender, Timer)
+        Dim iSendingDelay As Integer
+
+        ' A message is sent while iLoopsCompleted does not exceed Loops, so Loops 2 gives three
+        ' sends.
+        If Module1.cCanMessages.Item(iMsgSelectIndex + 1).Loops >= iLoopsCompleted Then
+            Module1.objHost.SendMessage(CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).GetMessage)
+
+            iAggregateTime += Tmr.Interval
+            iLoopsCompleted += 1
+            iSendingDelay = CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).SendingDelay
+
+
+        Else
+            'Delay Message
+            If iAggregateTime >= CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).SendingDelay Then
+                iMsgSelectIndex += 1
+                iAggregateTime = 0
+                iLoopsCompleted = 0
+
+                If iMsgSelectIndex >= Module1.cCanMessages.Count Then
+                    'Stop the Sending
+                    Tmr.Stop()
+                    iMsgSelectIndex = 0
+                    Me.btnStop.Enabled = False
+                    Me.btnTransmit.Enabled = True
+                    Me.lstMessages.Enabled = True
+                    Return
+                End If
+
+            Else
+                iAggregateTime += Tmr.Interval
+            End If
+
+        End If
+
+
+
+        ' A Tag of zero means no time limit.
+        If CType(Tmr.Tag, Integer) <> 0 Then
+            If (iAggregateTime >= CInt(CType(Tmr.Tag, Integer))) Then
+                Tmr.Stop()
+                Me.btnTransmit.Enabled = True
+                Me.btnStop.Enabled = False
+                Me.lstMessages.Enabled = True
+
+            End If
+
+        End If
+
+        ' The next tick fires after the sent message's delay.
+        Tmr.Interval = iSendingDelay
+
+
+    End Sub
+
+
+End Class

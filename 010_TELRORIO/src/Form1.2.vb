@@ -1,0 +1,105 @@
+Imports System.Runtime.InteropServices
+Imports System.Collections.ObjectModel
+Imports JALLETOR.Interfaces
+
+Module Module1
+    Friend Const sPartnumber As String = "8" 'Your plugin's part number
+    Friend Const sName As String = "Message Tracer" 'Your plugin's display name
+    Friend Const bDeveloperMode As Boolean = True
+    Friend cCanMessages As New Collection
+
+    Friend objHost As IHost
+    Friend OpMode As String
+    Friend frmPlugin As Form1 = Nothing
+    Friend frmMain As Form1 = Nothing
+    Friend cListViewItems As New Collection
+
+    ''' <summary>
+    ''' Needs frmPlugin and objHost set before it is called. Settings are saved before the host is
+    ''' told the plugin closed.
+    ''' </summary>
+    Public Sub ClosePlugin()
+        My.Settings.LastLocation = frmPlugin.Location
+        My.Settings.LastSize = frmPlugin.Size
+        My.Settings.Save()
+
+        cListViewItems.Clear()
+
+        objHost.PluginClosed(sPartnumber)
+    End Sub
+
+End Module
+Public Class OptimizedFreeListView
+    Inherits Windows.Forms.ListView
+
+    Public Sub New()
+        MyBase.New()
+        SetStyle(ControlStyles.OptimizedDoubleBuffer Or _
+                    ControlStyles.AllPaintingInWmPaint, True)
+
+        SetStyle(ControlStyles.EnableNotifyMessage, True)
+    End Sub
+
+    ' Find the first Containercontrol in the hierarchy of this control's parentage. 
+    ' It can return "Nothing" if none is found. 
+    Private Function FindContainerControl() As ContainerControl
+        Dim ctl As Control = Me ' Start with this control 
+        Dim container As ContainerControl = Nothing
+        While (ctl IsNot Nothing)
+            If (TypeOf ctl Is ContainerControl) Then
+                container = DirectCast(ctl, ContainerControl)
+                Exit While
+            End If
+            ctl = ctl.Parent
+        End While
+
+        Return container
+    End Function
+
+    Const WM_LBUTTONDOWN As Integer = &H201
+    Const WM_RBUTTONDOWN As Integer = &H204
+    Const WM_MBUTTONDOWN As Integer = &H207
+    Const WM_MOUSEACTIVATE As Integer = &H21
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        Try
+            Select Case m.Msg
+                ' The default background erase is skipped. Only the area outside the items is
+                ' filled, so rows are not blanked and then redrawn, which would flicker.
+                Case &H14 ' WM_ERASEBKGND
+                    ' For this message WParam holds the device context to paint on.
+                    Dim g As Graphics = Graphics.FromHdc(m.WParam)
+                    For Each li As ListViewItem In Items
+                        ' Each item's left 2 pixels stay in the fill area.
+                        g.ExcludeClip(New Rectangle(li.Bounds.Left + 2, li.Bounds.Top, li.Bounds.Width - 2, li.Bounds.Height))
+                    Next
+                    Using br As New SolidBrush(BackColor)
+                        g.FillRegion(br, g.Clip)
+                        g.Dispose()
+                    End Using
+                Case WM_MOUSEACTIVATE, WM_LBUTTONDOWN, WM_RBUTTONDOWN, WM_MBUTTONDOWN
+                    If Not DesignMode Then       ' avoid the infamous "object reference not set..." while in design mode.
+                        Dim parentcontainer As ContainerControl = FindContainerControl()
+                        If parentcontainer IsNot Nothing Then
+                            ' The container is focused only when this list is not already its
+                            ' active control.
+                            If parentcontainer.ActiveControl IsNot Me Then       ' we only need to move the focus if we don't already have it
+                                parentcontainer.Focus()
+                            End If
+                        End If
+                    End If
+                    ' These mouse messages go straight to the default window procedure and skip
+                    ' the managed ListView and Control handling.
+                    DefWndProc(m)
+                Case Else
+                    MyBase.WndProc(m)
+            End Select
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
+        End Try
+    End Sub
+
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        MyBase.OnPaint(e)
+    End Sub
+
+End Class
