@@ -142,7 +142,7 @@ Public Class frmMonitor
                     Dim TID As Integer = AddItemToList(CAN_MSG)
                     ' -1 means the row already exists, so the index stored earlier is kept.
                     If TID > -1 Then CAN_MSG.ListviewIndex = TID
-                    If CAN_MSG.UpdateDisplay() Then
+                    If CAN_MSG.UpdateDisplay Then
                         ' The flag is cleared first, so later ticks skip this message until it is
                         ' flagged again.
                         CAN_MSG.UpdateDisplay = False
@@ -212,12 +212,12 @@ Public Class frmMonitor
                         ' Rows are addressed by ListviewIndex, so it must still point at this
                         ' message's row. Cell 0 is the ID, 1 the name, 2 the DLC, 3 to 10 the data
                         ' bytes, 11 the time and 12 the count.
-                        TStr = CAN_MSG.Name()
+                        TStr = CAN_MSG.Name
                         ' Each cell is compared before it is assigned, so unchanged cells are not
                         ' rewritten.
                         If ListView1.Items(CAN_MSG.ListviewIndex).SubItems(1).Text <> TStr _
                             Then ListView1.Items(CAN_MSG.ListviewIndex).SubItems(1).Text = TStr
-                        TStr = CAN_MSG.DL()
+                        TStr = CAN_MSG.DL
                         If ListView1.Items(CAN_MSG.ListviewIndex).SubItems(2).Text <> TStr _
                             Then ListView1.Items(CAN_MSG.ListviewIndex).SubItems(2).Text = TStr
                         TStr = MSGData(0)
@@ -244,10 +244,10 @@ Public Class frmMonitor
                         TStr = MSGData(7)
                         If ListView1.Items(CAN_MSG.ListviewIndex).SubItems(10).Text <> TStr _
                             Then ListView1.Items(CAN_MSG.ListviewIndex).SubItems(10).Text = TStr
-                        TStr = CAN_MSG.ThisTime()
+                        TStr = CAN_MSG.ThisTime
                         If ListView1.Items(CAN_MSG.ListviewIndex).SubItems(11).Text <> TStr _
                             Then ListView1.Items(CAN_MSG.ListviewIndex).SubItems(11).Text = TStr
-                        TStr = CAN_MSG.Count()
+                        TStr = CAN_MSG.Count
                         If ListView1.Items(CAN_MSG.ListviewIndex).SubItems(12).Text <> TStr _
                             Then ListView1.Items(CAN_MSG.ListviewIndex).SubItems(12).Text = TStr
                     End If

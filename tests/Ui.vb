@@ -1,0 +1,39 @@
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the Windows Forms message loop of the test thread until a condition holds.
+''' </summary>
+Module Ui
+    Public Function PumpUntil(ByVal Condition As Func(Of Boolean), Optional ByVal Milliseconds As Integer = 5000) As Boolean
+        Dim Deadline As Date = Now.AddMilliseconds(Milliseconds)
+        Do Until Condition()
+            If Now > Deadline Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Clicks a button whose handler opens a modal dialog of type T, reads the dialog once it is
+    ''' shown and closes it.
+    ''' </summary>
+    Public Function ReadDialog(Of T As Form, R)(ByVal Click As Action, ByVal Read As Func(Of T, R)) As R
+        Dim Result As R
+        Dim Poll As New Timer With {.Interval = 50}
+        AddHandler Poll.Tick, Sub()
+                                  Dim Dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                  If Dialog IsNot Nothing AndAlso Dialog.Visible Then
+                                      Poll.Stop()
+                                      Result = Read(Dialog)
+                                      Dialog.Close()
+                                  End If
+                              End Sub
+        Poll.Start()
+        Click()
+        Poll.Dispose()
+        Return Result
+    End Function
+End Module
