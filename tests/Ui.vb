@@ -6,6 +6,20 @@ Imports Xunit
 ''' Runs the Windows Forms message loop of the test thread until a condition holds.
 ''' </summary>
 Module Ui
+    Private MainForm As DordaVik.frmMain
+
+    ''' <summary>
+    ''' Starts the host once, as clsMain does, with the plug-ins found in the test folder.
+    ''' </summary>
+    Public Function StartHost() As DordaVik.frmMain
+        If MainForm Is Nothing Then
+            MainForm = New DordaVik.frmMain(DordaVik.PluginServices.FindPlugins(AppDomain.CurrentDomain.BaseDirectory, "JALLETOR.Interfaces.IPlugin"))
+            DordaVik.objForm = MainForm
+            MainForm.Show()
+        End If
+        Return MainForm
+    End Function
+
     Public Function PumpUntil(ByVal Condition As Func(Of Boolean), Optional ByVal Milliseconds As Integer = 5000) As Boolean
         Dim Deadline As Date = Now.AddMilliseconds(Milliseconds)
         Do Until Condition()

@@ -8,6 +8,7 @@ Public Class frmMain
     Friend OpenPlugins As New Collection
     Private Monitor As frmMonitor
     Private Transmitter As frmTransmitter
+    Private ReadOnly Adapter As New UCG.Adapter
 
     Friend Sub New(ByVal Plugins() As PluginServices.AvailablePlugin)
         InitializeComponent()
@@ -37,6 +38,67 @@ Public Class frmMain
             objPlugin.UpdateCANCollection(cCanMessages)
             OpenPlugins.Add(objPlugin, objPlugin.PartNumber)
         End If
+    End Sub
+
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Connected = Adapter.Open()
+        If Connected Then UCGVersion = Adapter.Firmware
+        Dim SendThread As New Threading.Thread(AddressOf SendFrames)
+        SendThread.IsBackground = True
+        SendThread.Start()
+        Timer1.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Takes each frame from the plug-in slot to the adapter and frees the slot. The DLC is the
+    ''' upper bound of PluginCANBufferData.
+    ''' </summary>
+    Private Sub SendFrames()
+        Do
+            If PluginCANBufferFull Then
+                Dim Data(PluginCANBufferData.GetUpperBound(0) - 1) As Byte
+                Array.Copy(PluginCANBufferData, Data, Data.Length)
+                Adapter.Write(PluginCANBufferID, Data)
+                PluginCANBufferFull = False
+            Else
+                Threading.Thread.Sleep(1)
+            End If
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Puts every frame read from the adapter into cCanMessages under its Tag, then hands the
+    ''' collection to the open plug-ins.
+    ''' </summary>
+    Friend Sub ReceiveFrames()
+        Dim ID() As Byte = Nothing, Data() As Byte = Nothing
+        Do While Adapter.Read(ID, Data)
+            Dim Tag As String = CStr(ID(0) * 2 ^ 24 + ID(1) * 2 ^ 16 + ID(2) * 2 ^ 8 + ID(3))
+            Dim Msg As IPlugin.CAN_Message
+            If cCanMessages.Contains(Tag) Then
+                Msg = cCanMessages(Tag)
+            Else
+                Msg = New IPlugin.CAN_Message
+                Msg.Tag = Tag
+                cCanMessages.Add(Msg, Tag)
+            End If
+            Dim Time As Long = Date.Now.Ticks \ TimeSpan.TicksPerMillisecond
+            If Msg.Count > 0 Then Msg.ThisTime = Time - Msg.LastTime
+            Msg.LastTime = Time
+            Msg.ID = ID
+            Msg.DL = Data.Length
+            Msg.Data = New Byte(7) {}
+            Array.Copy(Data, Msg.Data, Data.Length)
+            Msg.Count += 1
+            Msg.UpdateDisplay = True
+        Loop
+        For Each objPlugin As IPlugin In OpenPlugins
+            objPlugin.UpdateCANCollection(cCanMessages)
+        Next
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
+        ReceiveFrames()
     End Sub
 
     ''' <summary>
