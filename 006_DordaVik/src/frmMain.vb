@@ -41,8 +41,14 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' The tables start in a known state, so frames decode only against loaded messages.
+        InitStructures()
+        CanColors = New Color() {Color.Red, Color.Blue, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Magenta, Color.Teal, Color.Olive, Color.Navy, Color.Black}
         Connected = Adapter.Open()
         If Connected Then UCGVersion = Adapter.Firmware
+        ' Received bytes decode while the adapter is connected.
+        ModeI.Rx = Connected
+        ModeO.Rx = Connected
         Dim SendThread As New Threading.Thread(AddressOf SendFrames)
         SendThread.IsBackground = True
         SendThread.Start()
@@ -91,20 +97,104 @@ Public Class frmMain
             Array.Copy(Data, Msg.Data, Data.Length)
             Msg.Count += 1
             Msg.UpdateDisplay = True
+            DecodeFrame(Msg)
         Loop
         For Each objPlugin As IPlugin In OpenPlugins
             objPlugin.UpdateCANCollection(cCanMessages)
         Next
     End Sub
 
+    ''' <summary>
+    ''' Copies the frame into every message record with its four ID bytes and decodes the signals
+    ''' of each one's chain; the frame takes that message's name.
+    ''' </summary>
+    Private Sub DecodeFrame(ByVal Msg As IPlugin.CAN_Message)
+        For m As Integer = 0 To QUARIZA_MRecords.GetUpperBound(0)
+            If QUARIZA_MRecords(m).CAN_ID_0 = Msg.ID(0) And QUARIZA_MRecords(m).CAN_ID_1 = Msg.ID(1) And QUARIZA_MRecords(m).CAN_ID_2 = Msg.ID(2) And QUARIZA_MRecords(m).CAN_ID_3 = Msg.ID(3) Then
+                Array.Copy(Msg.Data, QUARIZA_MRecords(m).Data, Msg.Data.Length)
+                Msg.Name = QUARIZA_MRecords(m).Name
+                Dim i As Integer = QUARIZA_MRecords(m).IsoLink
+                Do Until i = 255
+                    CrunchIso(QUARIZA_MRecords(m), QUARIZA_IRecords(i))
+                    i = QUARIZA_IRecords(i).NextiRecord
+                Loop
+            End If
+        Next
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         ReceiveFrames()
+        For Each Item As ListViewItem In ListView1.Items
+            Dim Value As String = CStr(QUARIZA_IRecords(Item.Tag).CatalogValue)
+            If Item.SubItems(2).Text <> Value Then Item.SubItems(2).Text = Value
+        Next
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenToolStripMenuItem.Click
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then OpenDefinitionFile(OpenFileDialog1.FileName)
     End Sub
 
     ''' <summary>
-    ''' Stores the message in modQuariza.wrap_MSG_record with its signals in wrap_ISO_records.
+    ''' Loads a definition file into the message and signal tables and lists its signals.
+    ''' </summary>
+    Friend Sub OpenDefinitionFile(ByVal Path As String)
+        InitStructures()
+        ImportSOLVODEXFile_RoutineInModule(Path)
+        ListView1.Items.Clear()
+        For i As Integer = 0 To QUARIZA_IRecords.GetUpperBound(0)
+            If QUARIZA_IRecords(i).Type <> QUARIZA_IRecord_types.endofrecords Then
+                Dim Item As New ListViewItem(QUARIZA_IRecords(i).Name)
+                Item.SubItems.Add(QUARIZA_MRecords(GetIRecordParentByIndex(i)).Name)
+                Item.SubItems.Add(CStr(QUARIZA_IRecords(i).CatalogValue))
+                Item.Tag = i
+                ListView1.Items.Add(Item)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A checked signal becomes a scope channel of the open plug-ins, in the next colour of
+    ''' CanColors; unchecking it removes the channel.
+    ''' </summary>
+    Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As ItemCheckedEventArgs) Handles ListView1.ItemChecked
+        If e.Item.Checked Then
+            e.Item.ForeColor = CanColors(ColorIndex)
+            ColorIndex = (ColorIndex + 1) Mod CanColors.Length
+        End If
+        For Each objPlugin As IPlugin In OpenPlugins
+            objPlugin.SetScope(e.Item.ForeColor, e.Item.Tag, If(e.Item.Checked, 1, 0))
+        Next
+        If Not e.Item.Checked Then e.Item.ForeColor = ListView1.ForeColor
+    End Sub
+
+    ''' <summary>
+    ''' Puts wrap_MSG_record into the first free message slot, keeping that slot's Data buffer,
+    ''' and chains each of wrap_ISO_records not already held for its IDs into free signal slots.
+    ''' A message none of whose signals is new is not added.
     ''' </summary>
     Public Sub CreateRecordsInDatabase_WRAPPER()
+        Dim m As Integer = -1, Last As Integer = -1
+        For Each Iso As QUARIZA_IRecord In wrap_ISO_records
+            If DoesIRecordExist(wrap_MSG_record, Iso) = -1 Then
+                Dim i As Integer = Array.FindIndex(QUARIZA_IRecords, Function(r) r.Type = QUARIZA_IRecord_types.endofrecords)
+                If i = -1 Then Exit For
+                If m = -1 Then
+                    m = Array.FindIndex(QUARIZA_MRecords, Function(r) r.Type = QUARIZA_MRecord_types.endofrecords)
+                    If m = -1 Then Exit For
+                    Dim Data() As Byte = QUARIZA_MRecords(m).Data
+                    QUARIZA_MRecords(m) = wrap_MSG_record
+                    QUARIZA_MRecords(m).Index = m
+                    QUARIZA_MRecords(m).Data = Data
+                    QUARIZA_MRecords(m).IsoLink = i
+                Else
+                    QUARIZA_IRecords(Last).NextiRecord = i
+                End If
+                QUARIZA_IRecords(i) = Iso
+                QUARIZA_IRecords(i).Index = i
+                QUARIZA_IRecords(i).NextiRecord = 255
+                Last = i
+            End If
+        Next
     End Sub
 
     Public Sub ClearMessages()

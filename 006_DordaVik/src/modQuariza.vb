@@ -373,9 +373,9 @@ Module modQuariza
         Dim iEnd As Integer = importMRecords.GetUpperBound(0)
         Dim iEnd_I As Integer = importIRecords.GetUpperBound(0)
         Dim iMsgSearch As Integer = 0
-        ' Static, so both keep their value across calls.
-        Static firstHead As String = ""
-        Static secondHead As String = ""
+        ' Start empty on every call, so the first msg_ and iso_ prefixes of each file open records.
+        Dim firstHead As String = ""
+        Dim secondHead As String = ""
 
 
         Dim textStream As System.IO.StreamReader
