@@ -20,6 +20,15 @@ Module Ui
         Return MainForm
     End Function
 
+    ''' <summary>
+    ''' Opens a plug-in from the host's menu by the name it lists.
+    ''' </summary>
+    Public Function OpenPlugin(ByVal Name As String) As JALLETOR.Interfaces.IPlugin
+        Dim Main As DordaVik.frmMain = StartHost()
+        Main.PluginsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = Name).PerformClick()
+        Return Main.OpenPlugins.Cast(Of JALLETOR.Interfaces.IPlugin).First(Function(p) p.Name = Name)
+    End Function
+
     Public Function PumpUntil(ByVal Condition As Func(Of Boolean), Optional ByVal Milliseconds As Integer = 5000) As Boolean
         Dim Deadline As Date = Now.AddMilliseconds(Milliseconds)
         Do Until Condition()

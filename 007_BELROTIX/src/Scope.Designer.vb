@@ -28,6 +28,7 @@ Partial Class Scope
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.AddCursorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
@@ -64,7 +65,7 @@ Partial Class Scope
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddCursorToolStripMenuItem, Me.SaveFileToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddCursorToolStripMenuItem, Me.SaveFileToolStripMenuItem, Me.SettingsToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(135, 48)
         '
@@ -79,6 +80,12 @@ Partial Class Scope
         Me.SaveFileToolStripMenuItem.Name = "SaveFileToolStripMenuItem"
         Me.SaveFileToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
         Me.SaveFileToolStripMenuItem.Text = "Save File..."
+        '
+        'SettingsToolStripMenuItem
+        '
+        Me.SettingsToolStripMenuItem.Name = "SettingsToolStripMenuItem"
+        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
+        Me.SettingsToolStripMenuItem.Text = "Settings..."
         '
         'Panel1
         '
@@ -222,4 +229,5 @@ Partial Class Scope
     Friend WithEvents TrackBar3 As System.Windows.Forms.TrackBar
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents AddCursorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -349,8 +349,16 @@ Public Class Form1
     ' MySourceAddress (250) is sent as the sender byte.
     arrTX_ID(3) = MySourceAddress
 
-    ' Packed the same way as the preview in CheckForChanges, with the self-configurable byte in
-    ' arrTX_Data(0).
+    PackPendingName(arrTX_Data)
+
+    Module1.objHost.SendCAN(arrTX_ID, arrTX_Data, False, False, 8)
+  End Sub
+
+  ''' <summary>
+  ''' Packed the same way as the preview in CheckForChanges, with the self-configurable byte in
+  ''' Data(0).
+  ''' </summary>
+  Private Sub PackPendingName(ByVal arrTX_Data() As Byte)
     arrTX_Data(0) = CType((pending_SelfConfigurableAddress << 7) Or (pending_IndustryGroup << 4) Or (pending_DeviceClassInstance), Byte)
     arrTX_Data(1) = CType((pending_DeviceClass << 1) Or (pending_Reserved), Byte)
     arrTX_Data(2) = CType((pending_Function), Byte)
@@ -359,11 +367,29 @@ Public Class Form1
     arrTX_Data(5) = CType(((pending_ManufactureCode And 7) << 5) Or (pending_IdenityNumber >> 16), Byte)
     arrTX_Data(6) = CType(((pending_IdenityNumber >> 8) And 255), Byte)
     arrTX_Data(7) = CType(((pending_IdenityNumber) And 255), Byte)
-
-    Module1.objHost.SendCAN(arrTX_ID, arrTX_Data, False, False, 8)
   End Sub
 
+  ''' <summary>
+  ''' Sends the pending NAME to the selected controller from MySourceAddress, then takes the
+  ''' pending values as current, so the highlights clear.
+  ''' </summary>
   Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    'Write Changes
+    MSG_NM_CLAIM(2) = current_SourceAddress
+    MSG_NM_CLAIM(3) = MySourceAddress
+    PackPendingName(DATA_NM_CLAIM)
+    Module1.objHost.SendCAN(MSG_NM_CLAIM, DATA_NM_CLAIM, False, False, 8)
 
+    current_SourceAddress = pending_SourceAddress
+    current_SelfConfigurableAddress = pending_SelfConfigurableAddress
+    current_IndustryGroup = pending_IndustryGroup
+    current_DeviceClassInstance = pending_DeviceClassInstance
+    current_DeviceClass = pending_DeviceClass
+    current_Reserved = pending_Reserved
+    current_Function = pending_Function
+    current_FunctionInstance = pending_FunctionInstance
+    current_ECUInstance = pending_ECUInstance
+    current_ManufactureCode = pending_ManufactureCode
+    current_IdenityNumber = pending_IdenityNumber
   End Sub
 End Class
