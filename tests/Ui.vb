@@ -47,11 +47,11 @@ Module Ui
         Dim Result As R
         Dim Poll As New Timer With {.Interval = 50}
         AddHandler Poll.Tick, Sub()
-                                  Dim Dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                  Dim Dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal)
                                   If Dialog IsNot Nothing AndAlso Dialog.Visible Then
                                       Poll.Stop()
                                       Result = Read(Dialog)
-                                      Dialog.Close()
+                                      If Dialog.Visible Then Dialog.Close()
                                   End If
                               End Sub
         Poll.Start()
@@ -59,4 +59,21 @@ Module Ui
         Poll.Dispose()
         Return Result
     End Function
+
+    ''' <summary>
+    ''' Answers the file dialog that Click opens with Path, as a user typing it and pressing Save.
+    ''' </summary>
+    Public Sub AnswerFileDialog(ByVal Path As String, ByVal Click As Action)
+        ReadDialog(Of Form, Boolean)(Click, Function(Dialog)
+                                                Dim All As New List(Of Control)
+                                                Dim Walk As Action(Of Control) = Sub(c)
+                                                                                     All.Add(c)
+                                                                                     For Each k As Control In c.Controls : Walk(k) : Next
+                                                                                 End Sub
+                                                Walk(Dialog)
+                                                All.OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = Path
+                                                All.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                                Return True
+                                            End Function)
+    End Sub
 End Module

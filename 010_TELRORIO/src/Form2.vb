@@ -173,7 +173,8 @@ Public Class Form2
         ' Only lblT1's ForeColor is passed on, because "Change Forcolor (All)" always sets all
         ' eight labels to the same colour.
         frmPlugin.ListView1.ForeColor = lblT1.ForeColor
-
+        ' Reopening this window shows the applied filters.
+        frmPlugin.FilterSaved = True
 
     End Sub
 
