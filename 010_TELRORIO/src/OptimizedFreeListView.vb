@@ -65,9 +65,9 @@ Public Class OptimizedFreeListView
                             End If
                         End If
                     End If
-                    ' These mouse messages go straight to the default window procedure and skip
-                    ' the managed ListView and Control handling.
-                    DefWndProc(m)
+                    ' The ListView itself selects the clicked row: under Mono there is no native
+                    ' control behind the default window procedure to do it.
+                    MyBase.WndProc(m)
                 Case Else
                     MyBase.WndProc(m)
             End Select
