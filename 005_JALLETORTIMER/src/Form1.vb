@@ -5,6 +5,7 @@ Public Class Form1
         CanMsg.ID = txtID.Text
         CanMsg.StrMessage = txtMessage.Text
         CanMsg.Loops = txtLoops.Text
+        CanMsg.SendingDelay = numDelay.Value
         ' The Collection is one-based, and keying each entry by its position keeps keys in step
         ' with indexes while items are added or removed only at the end.
         Module1.cCanMessages.Add(CanMsg, Convert.ToString(Module1.cCanMessages.Count + 1))
@@ -27,6 +28,7 @@ Public Class Form1
     Private Sub btnTransmit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTransmit.Click
 
         Dim Tmr As New Timer
+        SendTimer = Tmr
         Tmr.Tag = txtTime.Text
         ' A one-millisecond first interval sends the first message almost at once; later intervals
         ' come from each message's delay.
@@ -37,18 +39,21 @@ Public Class Form1
         Me.btnStop.Enabled = True
         Me.lstMessages.Enabled = False
     End Sub
+    Dim SendTimer As Timer
     Dim iMsgSelectIndex As Integer
     Dim iLoopsCompleted As Integer
     Dim iAggregateTime As Integer
 
     Private Sub OnSendMessageTimerTick(ByVal sender As Object, ByVal e As EventArgs)
         Dim Tmr As Timer = CType(sender, Timer)
-        Dim iSendingDelay As Integer
+        ' Static, so a tick that sends nothing keeps the last message's delay.
+        Static iSendingDelay As Integer
 
         ' A message is sent while iLoopsCompleted does not exceed Loops, so Loops 2 gives three
         ' sends.
         If Module1.cCanMessages.Item(iMsgSelectIndex + 1).Loops >= iLoopsCompleted Then
-            Module1.objHost.SendMessage(CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).GetMessage)
+            Dim Msg As JALLETOR.Interfaces.IPlugin.CAN_Message = CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).GetMessage
+            Module1.objHost.SendCAN(Msg.ID, Msg.Data, True, False, Msg.DL)
 
             iAggregateTime += Tmr.Interval
             iLoopsCompleted += 1
@@ -96,6 +101,23 @@ Public Class Form1
         Tmr.Interval = iSendingDelay
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Ends the run the way the end of the list does.
+    ''' </summary>
+    Private Sub btnStop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStop.Click
+        SendTimer.Stop()
+        iMsgSelectIndex = 0
+        iAggregateTime = 0
+        iLoopsCompleted = 0
+        Me.btnStop.Enabled = False
+        Me.btnTransmit.Enabled = True
+        Me.lstMessages.Enabled = True
+    End Sub
+
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ClosePlugin()
     End Sub
 
 

@@ -1,0 +1,83 @@
+Imports DordaVik
+Imports JALLETOR.Interfaces
+Imports Xunit
+
+Public Class TimerTests
+    Private Shared Sub AddMessage(ByVal Form As JALLETOR_TIMER.Form1, ByVal ID As String, ByVal Data As String, ByVal Loops As Integer, ByVal Delay As Integer)
+        Form.txtID.Text = ID
+        Form.txtMessage.Text = Data
+        Form.txtLoops.Text = CStr(Loops)
+        Form.numDelay.Value = Delay
+        Form.btnAddCanMessage.PerformClick()
+    End Sub
+
+    Private Shared Function OpenTimer() As IPlugin
+        Dim Plugin As IPlugin = OpenPlugin("CAN Timer")
+        JALLETOR_TIMER.Module1.cCanMessages.Clear()
+        cCanMessages.Clear()
+        Return Plugin
+    End Function
+
+    <Fact>
+    Public Sub TransmitSendsTheListInOrderWithItsLoops()
+        Dim Plugin As IPlugin = OpenTimer()
+        Try
+            Dim Form As JALLETOR_TIMER.Form1 = JALLETOR_TIMER.Module1.frmPlugin
+            AddMessage(Form, "18EF0102", "01 02 03", 1, 20)
+            AddMessage(Form, "0CFF0005", "AA", 0, 20)
+            Assert.Equal({"18EF0102 01 02 03", "0CFF0005 AA"}, Form.lstMessages.Items.Cast(Of String))
+            Form.btnTransmit.PerformClick()
+            Assert.False(Form.btnTransmit.Enabled)
+            Assert.True(Form.btnStop.Enabled)
+            Assert.True(PumpUntil(Function() Form.btnTransmit.Enabled))
+            Assert.False(Form.btnStop.Enabled)
+            Assert.True(PumpUntil(Function() cCanMessages.Count = 2))
+            Dim First As IPlugin.CAN_Message = cCanMessages(CStr(&H18EF0102))
+            Dim Second As IPlugin.CAN_Message = cCanMessages(CStr(&HCFF0005))
+            Assert.Equal(2, First.Count)
+            Assert.Equal(1, Second.Count)
+            Assert.True(Second.LastTime >= First.LastTime)
+            Assert.Equal(New Byte() {1, 2, 3, 0, 0, 0, 0, 0}, First.Data)
+            Assert.Equal(&HAA, Second.Data(0))
+        Finally
+            Plugin.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TimeLimitAndStopEndARunAndTheListCanBeTrimmed()
+        Dim Plugin As IPlugin = OpenTimer()
+        Try
+            Dim Form As JALLETOR_TIMER.Form1 = JALLETOR_TIMER.Module1.frmPlugin
+            Dim Tag As String = CStr(&H18EF0102)
+            AddMessage(Form, "18EF0102", "01", 1000, 10)
+            Form.txtTime.Text = "50"
+            Form.btnTransmit.PerformClick()
+            Assert.True(PumpUntil(Function() Form.btnTransmit.Enabled))
+            Assert.InRange(CInt(cCanMessages(Tag).Count), 1, 10)
+
+            Form.txtTime.Text = "0"
+            Form.btnStop.PerformClick()
+            cCanMessages.Clear()
+            Form.btnTransmit.PerformClick()
+            Assert.True(PumpUntil(Function() cCanMessages.Contains(Tag)))
+            Form.btnStop.PerformClick()
+            Assert.True(Form.btnTransmit.Enabled)
+            PumpUntil(Function() False, 200)
+            Dim Sent As Integer = cCanMessages(Tag).Count
+            PumpUntil(Function() False, 200)
+            Assert.Equal(Sent, cCanMessages(Tag).Count)
+
+            AddMessage(Form, "0CFF0005", "AA", 0, 10)
+            AddMessage(Form, "0CFF0006", "BB", 0, 10)
+            Form.btnRemoveLastMessage.PerformClick()
+            Assert.Equal(2, JALLETOR_TIMER.Module1.cCanMessages.Count)
+            Assert.Equal("0CFF0005 AA", Form.lstMessages.Items(1))
+            Form.btnClearMessages.PerformClick()
+            Assert.Equal(0, JALLETOR_TIMER.Module1.cCanMessages.Count)
+            Assert.Equal(0, Form.lstMessages.Items.Count)
+        Finally
+            Plugin.Close()
+        End Try
+    End Sub
+End Class
