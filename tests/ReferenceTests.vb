@@ -1,0 +1,29 @@
+Imports JALLETOR.Interfaces
+Imports Xunit
+
+Public Class ReferenceTests
+    <Fact>
+    Public Sub SearchShowsThePgnAndEachOfItsSpns()
+        ' The sample workbook lies beside the plug-in, where the program looks for it.
+        Dim Plugin As IPlugin = OpenPlugin("J1939 Reference")
+        Try
+            Dim Form As VELBETOR.Form1 = VELBETOR.Module1.frmPlugin
+            Dim Blank As String = vbCrLf & vbCrLf & vbCrLf & vbCrLf
+            Form.TextBox2.Text = "61444"
+            Form.Button1.PerformClick()
+            Dim Text As String = Form.TextBox1.Text
+            Assert.StartsWith(Blank & "PGN: 61444 Electronic Engine Controller 1" & vbCrLf, Text)
+            Assert.Contains("SPN: Engine Speed" & vbCrLf & "Pos: 4.1" & vbCrLf & "Length: 2 bytes" & vbCrLf & "Resolution: 0.125 rpm/bit" & vbCrLf &
+                            "Offset: 0 rpm" & vbCrLf & "Range: 0 to 8,031.875 rpm" & vbCrLf & "Description: Actual engine speed" & vbCrLf, Text)
+            Assert.Contains("SPN: Actual Engine - Percent Torque", Text)
+            Assert.DoesNotContain("Coolant", Text)
+            Assert.Equal(2, Text.Split({"SPN: "}, StringSplitOptions.None).Length - 1)
+
+            Form.TextBox2.Text = "12345"
+            Form.Button1.PerformClick()
+            Assert.Equal(Blank, Form.TextBox1.Text)
+        Finally
+            Plugin.Close()
+        End Try
+    End Sub
+End Class
