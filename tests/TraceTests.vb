@@ -47,6 +47,7 @@ Public Class TraceTests
         Dim Plugin As IPlugin = OpenPlugin("Message Tracer")
         Try
             Dim Form As TELRORIO.Form1 = TELRORIO.Module1.frmPlugin
+            cCanMessages.Clear()
             Form.ToolStripButton4.PerformClick()
             Dim Filters As TELRORIO.Form2 = Application.OpenForms.OfType(Of TELRORIO.Form2).First
             Filters.txtID0_0.Text = "&h18"
