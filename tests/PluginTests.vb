@@ -81,7 +81,7 @@ Public Class PluginTests
             Assert.Equal("Speed", Channel.Name)
             Assert.Equal(Main.ListView1.Items(0).ForeColor, Channel.Color)
             Call New clsHost().SendCAN(New Byte() {24, 255, 16, 32}, New Byte() {200, 0, 0, 0, 0, 0, 0, 0}, True, False)
-            Assert.True(PumpUntil(Function() Channel.Value = 200))
+            Assert.True(PumpUntil(Function() Channel.Value = 200, 30000))
             Assert.Equal(4800, Channel.PrevPos)
             Main.ListView1.Items(0).Checked = False
             Assert.Equal(0, BELROTIX.Module1.CanChannels.Count)

@@ -2,6 +2,8 @@ Imports JALLETOR.Interfaces
 
 ''' <summary>
 ''' The class the host creates: it opens this tool's window and hands it the host's traffic.
+''' RAW CAN RX, the Calibration Tool, the Message Transmitter, the J1939 Service Tool and the
+''' J1939 Reference compile this one file; the CAN Timer, CANScope and Message Tracer have their own.
 ''' </summary>
 Public Class Plugin
     Implements IPlugin
