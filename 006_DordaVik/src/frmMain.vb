@@ -197,6 +197,10 @@ Public Class frmMain
         Next
     End Sub
 
+    Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Adapter.Close()
+    End Sub
+
     Public Sub ClearMessages()
         cCanMessages.Clear()
     End Sub

@@ -11,8 +11,6 @@ Public Class Application
 End Class
 
 Public Class Workbooks
-    Private ReadOnly Opened As New List(Of Workbook)
-
     ''' <summary>
     ''' Reads every sheet of the workbook into memory.
     ''' </summary>
@@ -31,12 +29,13 @@ Public Class Workbooks
                 Book.Worksheets.Sheets(Reader.Name) = Sheet
             Loop While Reader.NextResult()
         End Using
-        Opened.Add(Book)
         Return Book
     End Function
 
+    ''' <summary>
+    ''' Nothing stays open: Open reads each workbook whole.
+    ''' </summary>
     Public Sub Close()
-        Opened.Clear()
     End Sub
 End Class
 
