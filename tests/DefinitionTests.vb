@@ -55,4 +55,13 @@ Public Class DefinitionTests
         Assert.Equal(1, Count(QUARIZA_MRecords, Function(r) r.Type <> QUARIZA_MRecord_types.endofrecords))
         Assert.Equal("Status", QUARIZA_MRecords(0).Name)
     End Sub
+
+    <Fact>
+    Public Sub ANonNumericValueShowsAMessageAndTheHostGoesOn()
+        Dim Main As frmMain = StartHost()
+        Dim Shown As Boolean = ReadDialog(Of Form, Boolean)(Sub() LoadFile("msg_1.name=Status", "msg_1.type=one"), Function(Dialog) True)
+        Assert.True(Shown)
+        Assert.Equal(0, Main.ListView1.Items.Count)
+        Assert.False(Main.IsDisposed)
+    End Sub
 End Class

@@ -70,12 +70,13 @@ Public Class PluginTests
         Dim Main As frmMain = StartHost()
         Dim Path As String = IO.Path.GetTempFileName
         IO.File.WriteAllLines(Path, {"msg_1.name=Status", "msg_1.type=1", "msg_1.id0=24", "msg_1.id1=255", "msg_1.id2=16", "msg_1.id3=32",
-            "msg_1.iso_1.name=Speed", "msg_1.iso_1.type=4", "msg_1.iso_1.para=0"})
+            "msg_1.iso_1.name=Speed", "msg_1.iso_1.type=4", "msg_1.iso_1.para=0", "msg_1.iso_2.name=Load", "msg_1.iso_2.type=4", "msg_1.iso_2.para=1"})
         Main.OpenDefinitionFile(Path)
         IO.File.Delete(Path)
+        ' A signal checked before the scope opens is one of its channels.
+        Main.ListView1.Items(0).Checked = True
         Dim Plugin As IPlugin = OpenPlugin("CANScope")
         Try
-            Main.ListView1.Items(0).Checked = True
             Assert.Equal(1, BELROTIX.Module1.CanChannels.Count)
             Dim Channel As BELROTIX.Module1.CAN_Channel = BELROTIX.Module1.CanChannels(1)
             Assert.Equal("Speed", Channel.Name)
@@ -83,7 +84,17 @@ Public Class PluginTests
             Call New clsHost().SendCAN(New Byte() {24, 255, 16, 32}, New Byte() {200, 0, 0, 0, 0, 0, 0, 0}, True, False)
             Assert.True(PumpUntil(Function() Channel.Value = 200, 30000))
             Assert.Equal(4800, Channel.PrevPos)
+            ' A channel unchecked while the scope is closed is gone when it reopens, and checking
+            ' it again adds it once.
+            Main.ListView1.Items(1).Checked = True
+            Plugin.Close()
+            Main.ListView1.Items(1).Checked = False
+            Plugin = OpenPlugin("CANScope")
+            Assert.Equal({"Speed"}, BELROTIX.Module1.CanChannels.Cast(Of BELROTIX.Module1.CAN_Channel).Select(Function(c) c.Name))
+            Main.ListView1.Items(1).Checked = True
+            Assert.Equal(2, BELROTIX.Module1.CanChannels.Count)
             Main.ListView1.Items(0).Checked = False
+            Main.ListView1.Items(1).Checked = False
             Assert.Equal(0, BELROTIX.Module1.CanChannels.Count)
         Finally
             Plugin.Close()

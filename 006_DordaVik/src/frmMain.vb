@@ -37,13 +37,17 @@ Public Class frmMain
         If objPlugin.ShowWindow(NewWindow, Me.Location, 0) Then
             objPlugin.UpdateCANCollection(cCanMessages)
             OpenPlugins.Add(objPlugin, objPlugin.PartNumber)
+            ' Signals checked before the plug-in opened become its scope channels too.
+            For Each Item As ListViewItem In ListView1.CheckedItems
+                objPlugin.SetScope(Item.ForeColor, Item.Tag, 1)
+            Next
         End If
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' The tables start in a known state, so frames decode only against loaded messages.
         InitStructures()
-        CanColors = New Color() {Color.Red, Color.Blue, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Magenta, Color.Teal, Color.Olive, Color.Navy, Color.Black}
+        CanColors = New Color() {Color.Red, Color.Blue, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Magenta, Color.Teal, Color.Olive, Color.Navy, Color.Gray}
         Connected = Adapter.Open()
         If Connected Then UCGVersion = Adapter.Firmware
         ' Received bytes decode while the adapter is connected.
@@ -139,7 +143,12 @@ Public Class frmMain
     ''' </summary>
     Friend Sub OpenDefinitionFile(ByVal Path As String)
         InitStructures()
-        ImportSOLVODEXFile_RoutineInModule(Path)
+        Try
+            ImportSOLVODEXFile_RoutineInModule(Path)
+        Catch ex As Exception
+            ' A bad value ends the import; what was loaded before it is still listed.
+            MsgBox(ex.Message)
+        End Try
         ListView1.Items.Clear()
         For i As Integer = 0 To QUARIZA_IRecords.GetUpperBound(0)
             If QUARIZA_IRecords(i).Type <> QUARIZA_IRecord_types.endofrecords Then

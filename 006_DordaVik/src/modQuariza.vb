@@ -420,7 +420,7 @@ Module modQuariza
                                         importMRecords(iEnd).Name = sParts(1)
                                     Case LCase("type")
                                         ' CInt throws on a non-numeric value, which ends the
-                                        ' import.
+                                        ' import; the host shows the message.
                                         importMRecords(iEnd).Type = CInt(sParts(1))
                                     Case LCase("timeout")
                                         importMRecords(iEnd).Timeout = CInt(sParts(1))

@@ -31,6 +31,8 @@ Public Class Plugin
     Public Function ShowWindow(ByVal NewWindow As IPlugin.OpenDialog, ByVal UserLocation As Point, ByVal Mode As Integer) As Boolean Implements IPlugin.ShowWindow
         frmPlugin = New Scope
         frmMain = frmPlugin
+        ' Each window starts with no channels; the host hands it the checked signals.
+        CanChannels.Clear()
         If My.Settings.LastLocation <> Point.Empty Then
             frmPlugin.StartPosition = FormStartPosition.Manual
             frmPlugin.Location = My.Settings.LastLocation

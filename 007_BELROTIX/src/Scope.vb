@@ -116,7 +116,7 @@ Public Class Scope
         ResetTheScope = True
 
         'scroll panel to the latest data as it comes in
-        Panel1.VerticalScroll.Value = Panel1.VerticalScroll.Maximum
+        Panel1.AutoScrollPosition = New Point(0, picGraph.Height)
 
         With tt
             .AutoPopDelay = 5000 ' default
