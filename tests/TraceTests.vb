@@ -52,6 +52,16 @@ Public Class TraceTests
             Dim Filters As TELRORIO.Form2 = Application.OpenForms.OfType(Of TELRORIO.Form2).First
             Filters.txtID0_0.Text = "&h18"
             Filters.txtID1_0.Text = "&hEF"
+            Filters.txtID0_4.Text = "12"
+            Filters.txtID1_4.Text = "240"
+            Filters.txtID2_4.Text = "4"
+            Filters.lblT5.Text = "Engine"
+            Filters.lblT5.BackColor = Color.Khaki
+            Filters.Button1.PerformClick()
+            Filters.Close()
+            ' Reopened after Apply, the window shows the applied rows, so applying again keeps row 5.
+            Form.ToolStripButton4.PerformClick()
+            Filters = Application.OpenForms.OfType(Of TELRORIO.Form2).First
             Filters.Button1.PerformClick()
             Filters.Close()
             Form.ToolStripButton5.PerformClick()
@@ -59,20 +69,24 @@ Public Class TraceTests
             Send(New Byte() {&H18, &HEF, 1, 2}, 1, 2, 3)
             Send(New Byte() {&HC, &HFF, 0, 0}, 4)
             Send(New Byte() {&H18, &HEF, 7, 9}, 5)
-            Assert.True(PumpUntil(Function() Form.ListView1.Items.Count = 2))
+            Send(New Byte() {&HC, &HF0, 4, &H17}, 6)
+            Assert.True(PumpUntil(Function() Form.ListView1.Items.Count = 3))
             Application.DoEvents()
-            Assert.Equal(2, Form.ListView1.Items.Count)
+            Assert.Equal(3, Form.ListView1.Items.Count)
+            Dim Engine As ListViewItem = Form.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "0CF00417")
+            Assert.Equal("Engine", Engine.SubItems(1).Text)
+            Assert.Equal(Color.Khaki.ToArgb, Engine.BackColor.ToArgb)
             Dim Row As ListViewItem = Form.ListView1.Items(0)
             Assert.Equal("18EF0102", Row.Text)
             Assert.Equal("1", Row.SubItems(1).Text)
             Assert.Equal(Color.FromArgb(230, 25, 75).ToArgb, Row.BackColor.ToArgb)
-            Assert.Equal("18EF0709", Form.ListView1.Items(1).Text)
+            Assert.Equal("18EF0709", Form.ListView1.Items.Cast(Of ListViewItem).Last(Function(i) i.Text.StartsWith("18EF")).Text)
 
             Dim Path As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString & ".txt")
             AnswerFileDialog(Path, Sub() Form.ExportToolStripMenuItem.PerformClick())
             Dim Lines() As String = IO.File.ReadAllLines(Path)
             IO.File.Delete(Path)
-            Assert.Equal(3, Lines.Length)
+            Assert.Equal(4, Lines.Length)
             Assert.StartsWith("""18EF0102"",""1"",""8"",""01"",""02"",""03"",""00"",", Lines(1))
         Finally
             Plugin.Close()

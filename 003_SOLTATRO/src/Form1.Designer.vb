@@ -242,7 +242,7 @@ Partial Class Form1
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
         Me.TableLayoutPanel2.RowCount = 4
         Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 17.0!))
-        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 27.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
         Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 28.0!))
         Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 40.0!))
         Me.TableLayoutPanel2.Size = New System.Drawing.Size(349, 99)
@@ -354,7 +354,7 @@ Partial Class Form1
         '
         Me.Button5.Location = New System.Drawing.Point(3, 20)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(96, 21)
+        Me.Button5.Size = New System.Drawing.Size(96, 26)
         Me.Button5.TabIndex = 10
         Me.Button5.Text = "Calibrate XX HI"
         Me.Button5.UseVisualStyleBackColor = True

@@ -358,11 +358,52 @@ Public Class Form2
             txtID2_3.Text = frmPlugin.ID2(3)
             txtID3_3.Text = frmPlugin.ID3(3)
 
+            txtID0_4.Text = frmPlugin.ID0(4)
+            txtID1_4.Text = frmPlugin.ID1(4)
+            txtID2_4.Text = frmPlugin.ID2(4)
+            txtID3_4.Text = frmPlugin.ID3(4)
+
+            txtID0_5.Text = frmPlugin.ID0(5)
+            txtID1_5.Text = frmPlugin.ID1(5)
+            txtID2_5.Text = frmPlugin.ID2(5)
+            txtID3_5.Text = frmPlugin.ID3(5)
+
+            txtID0_6.Text = frmPlugin.ID0(6)
+            txtID1_6.Text = frmPlugin.ID1(6)
+            txtID2_6.Text = frmPlugin.ID2(6)
+            txtID3_6.Text = frmPlugin.ID3(6)
+
+            txtID0_7.Text = frmPlugin.ID0(7)
+            txtID1_7.Text = frmPlugin.ID1(7)
+            txtID2_7.Text = frmPlugin.ID2(7)
+            txtID3_7.Text = frmPlugin.ID3(7)
+
             lblT1.Text = frmPlugin.FilterNames(0)
             lblT2.Text = frmPlugin.FilterNames(1)
             lblT3.Text = frmPlugin.FilterNames(2)
             lblT4.Text = frmPlugin.FilterNames(3)
+            lblT5.Text = frmPlugin.FilterNames(4)
+            lblT6.Text = frmPlugin.FilterNames(5)
+            lblT7.Text = frmPlugin.FilterNames(6)
+            lblT8.Text = frmPlugin.FilterNames(7)
 
+            lblT1.BackColor = frmPlugin.TraceColors(0)
+            lblT2.BackColor = frmPlugin.TraceColors(1)
+            lblT3.BackColor = frmPlugin.TraceColors(2)
+            lblT4.BackColor = frmPlugin.TraceColors(3)
+            lblT5.BackColor = frmPlugin.TraceColors(4)
+            lblT6.BackColor = frmPlugin.TraceColors(5)
+            lblT7.BackColor = frmPlugin.TraceColors(6)
+            lblT8.BackColor = frmPlugin.TraceColors(7)
+
+            lblT1.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT2.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT3.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT4.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT5.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT6.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT7.ForeColor = frmPlugin.ListView1.ForeColor
+            lblT8.ForeColor = frmPlugin.ListView1.ForeColor
 
         Else
             ' With no saved filters, every box is blanked, the names are reset to the row numbers,
