@@ -2,10 +2,10 @@ Imports JALLETOR.Interfaces
 
 ''' <summary>
 ''' The class the host creates: it opens this tool's window and hands it the host's traffic.
-''' RAW CAN RX, the Calibration Tool, the Message Transmitter, the J1939 Service Tool and the
-''' J1939 Reference compile this one file; the CAN Timer, CANScope and Message Tracer have their own.
+''' Every plug-in compiles this file; PluginWindow.vb, or the CAN Timer's, CANScope's and Message
+''' Tracer's own Plugin.vb, holds the rest: ShowWindow, UpdateCANCollection and SetScope.
 ''' </summary>
-Public Class Plugin
+Partial Public Class Plugin
     Implements IPlugin
 
     Public Sub Initialize(ByVal Host As IHost, ByVal HostClassName As String) Implements IPlugin.Initialize
@@ -30,29 +30,22 @@ Public Class Plugin
         End Get
     End Property
 
-    Public Function ShowWindow(ByVal NewWindow As IPlugin.OpenDialog, ByVal UserLocation As Point, ByVal Mode As Integer) As Boolean Implements IPlugin.ShowWindow
-        frmPlugin = New Form1
-        frmMain = frmPlugin
+    ''' <summary>
+    ''' Shows the tool's window where it was when it last closed.
+    ''' </summary>
+    Private Sub ShowAtLastLocation(ByVal Window As Form)
         If My.Settings.LastLocation <> Point.Empty Then
-            frmPlugin.StartPosition = FormStartPosition.Manual
-            frmPlugin.Location = My.Settings.LastLocation
+            Window.StartPosition = FormStartPosition.Manual
+            Window.Location = My.Settings.LastLocation
         End If
-        frmPlugin.Show()
-        Return True
-    End Function
+        Window.Show()
+    End Sub
 
     Public Sub Close() Implements IPlugin.Close
         frmPlugin.Close()
     End Sub
 
-    Public Sub UpdateCANCollection(ByVal CANMessages As Collection) Implements IPlugin.UpdateCANCollection
-        cCanMessages = CANMessages
-    End Sub
-
     Public Sub SendCANMessage(ByVal CANMessage As IPlugin.CAN_Message) Implements IPlugin.SendCANMessage
         objHost.SendCAN(CANMessage.ID, CANMessage.Data, True, False, CANMessage.DL)
-    End Sub
-
-    Public Sub SetScope(ByVal TheColor As Color, ByVal Item As Integer, ByVal AddOrRemove As Integer) Implements IPlugin.SetScope
     End Sub
 End Class
