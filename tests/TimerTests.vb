@@ -80,4 +80,38 @@ Public Class TimerTests
             Plugin.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub TheTimeLimitCoversTheWholeRunAndEmptyFieldsAndListsAreHandled()
+        Dim Plugin As IPlugin = OpenTimer()
+        Try
+            Dim Form As JALLETOR_TIMER.Form1 = JALLETOR_TIMER.Module1.frmPlugin
+            Dim First As String = CStr(&HCFF0001)
+            Dim Second As String = CStr(&HCFF0002)
+            AddMessage(Form, "0CFF0001", "01", 0, 10)
+            AddMessage(Form, "0CFF0002", "02", 0, 10)
+            ' 20 ms run out while the first message waits out its delay.
+            Form.txtTime.Text = "20"
+            Form.btnTransmit.PerformClick()
+            Assert.True(PumpUntil(Function() Form.btnTransmit.Enabled))
+            Assert.True(cCanMessages.Contains(First))
+            Assert.False(cCanMessages.Contains(Second))
+
+            ' An empty time field is no limit, and the next run starts from the first message.
+            cCanMessages.Clear()
+            Form.txtTime.Text = ""
+            Form.btnTransmit.PerformClick()
+            Assert.True(PumpUntil(Function() Form.btnTransmit.Enabled))
+            Assert.Equal(1, CInt(cCanMessages(First).Count))
+            Assert.Equal(1, CInt(cCanMessages(Second).Count))
+
+            Form.btnClearMessages.PerformClick()
+            Form.btnRemoveLastMessage.PerformClick()
+            Form.btnTransmit.PerformClick()
+            Assert.True(PumpUntil(Function() Form.btnTransmit.Enabled))
+            Assert.False(Form.btnStop.Enabled)
+        Finally
+            Plugin.Close()
+        End Try
+    End Sub
 End Class

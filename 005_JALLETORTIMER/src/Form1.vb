@@ -19,6 +19,7 @@ Public Class Form1
 
     Private Sub btnRemoveLastMessage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemoveLastMessage.Click
         ' An integer argument removes by one-based index, so Count is the last message.
+        If Module1.cCanMessages.Count = 0 Then Return
         Module1.cCanMessages.Remove(Module1.cCanMessages.Count)
         lstMessages.Items.RemoveAt(lstMessages.Items.Count - 1)
 
@@ -29,7 +30,9 @@ Public Class Form1
 
         Dim Tmr As New Timer
         SendTimer = Tmr
-        Tmr.Tag = txtTime.Text
+        ' Val reads an empty time field as 0, no time limit.
+        Tmr.Tag = Val(txtTime.Text)
+        iTotalTime = 0
         ' A one-millisecond first interval sends the first message almost at once; later intervals
         ' come from each message's delay.
         Tmr.Interval = 1
@@ -43,11 +46,20 @@ Public Class Form1
     Dim iMsgSelectIndex As Integer
     Dim iLoopsCompleted As Integer
     Dim iAggregateTime As Integer
+    ''' <summary>
+    ''' The time of the whole run, which the time limit is measured against.
+    ''' </summary>
+    Dim iTotalTime As Integer
 
     Private Sub OnSendMessageTimerTick(ByVal sender As Object, ByVal e As EventArgs)
         Dim Tmr As Timer = CType(sender, Timer)
-        ' Static, so a tick that sends nothing keeps the last message's delay.
-        Static iSendingDelay As Integer
+        ' The list is empty, or was cleared or trimmed during the run.
+        If iMsgSelectIndex >= Module1.cCanMessages.Count Then
+            btnStop_Click(Tmr, EventArgs.Empty)
+            Return
+        End If
+        ' The current message's delay, also while it waits before the next message.
+        Dim iSendingDelay As Integer = CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).SendingDelay
 
         ' A message is sent while iLoopsCompleted does not exceed Loops, so Loops 2 gives three
         ' sends.
@@ -57,7 +69,6 @@ Public Class Form1
 
             iAggregateTime += Tmr.Interval
             iLoopsCompleted += 1
-            iSendingDelay = CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).SendingDelay
 
 
         Else
@@ -85,14 +96,12 @@ Public Class Form1
 
 
 
-        ' A Tag of zero means no time limit.
+        ' A Tag of zero means no time limit. Reaching it ends the run as Stop does, so the next
+        ' Transmit starts from the first message.
+        iTotalTime += Tmr.Interval
         If CType(Tmr.Tag, Integer) <> 0 Then
-            If (iAggregateTime >= CInt(CType(Tmr.Tag, Integer))) Then
-                Tmr.Stop()
-                Me.btnTransmit.Enabled = True
-                Me.btnStop.Enabled = False
-                Me.lstMessages.Enabled = True
-
+            If (iTotalTime >= CInt(CType(Tmr.Tag, Integer))) Then
+                btnStop_Click(Tmr, EventArgs.Empty)
             End If
 
         End If
