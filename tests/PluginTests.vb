@@ -126,7 +126,8 @@ Public Class PluginTests
             Form.Button1.PerformClick()
             Dim Tag As String = TagOf(&H18, &H93, &H80, 250)
             Assert.True(PumpUntil(Function() cCanMessages.Contains(Tag)))
-            Assert.Equal(New Byte() {&H92, &HA, 9, &H19, &H52, &H61, 2, 3}, cCanMessages(Tag).Data)
+            ' The NAME goes out in the claim's order, lowest byte first.
+            Assert.Equal(New Byte() {3, 2, &H61, &H52, &H19, 9, &HA, &H92}, cCanMessages(Tag).Data)
             Assert.True(PumpUntil(Function() Form.lbl7.ForeColor = Color.Black))
         Finally
             Plugin.Close()

@@ -355,8 +355,8 @@ Public Class Form1
   End Sub
 
   ''' <summary>
-  ''' Packed the same way as the preview in CheckForChanges, with the self-configurable byte in
-  ''' Data(0).
+  ''' Packed the same way as the preview in CheckForChanges, then reversed into the order of a
+  ''' received claim, with the self-configurable byte in Data(7).
   ''' </summary>
   Private Sub PackPendingName(ByVal arrTX_Data() As Byte)
     arrTX_Data(0) = CType((pending_SelfConfigurableAddress << 7) Or (pending_IndustryGroup << 4) Or (pending_DeviceClassInstance), Byte)
@@ -367,6 +367,7 @@ Public Class Form1
     arrTX_Data(5) = CType(((pending_ManufactureCode And 7) << 5) Or (pending_IdenityNumber >> 16), Byte)
     arrTX_Data(6) = CType(((pending_IdenityNumber >> 8) And 255), Byte)
     arrTX_Data(7) = CType(((pending_IdenityNumber) And 255), Byte)
+    Array.Reverse(arrTX_Data)
   End Sub
 
   ''' <summary>
