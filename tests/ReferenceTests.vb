@@ -2,6 +2,10 @@ Imports JALLETOR.Interfaces
 Imports Xunit
 
 Public Class ReferenceTests
+    Private Shared Function SpnNames(ByVal Text As String) As String()
+        Return Text.Split({vbCrLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("SPN: ")).Select(Function(l) l.Substring(5)).ToArray
+    End Function
+
     <Fact>
     Public Sub SearchShowsThePgnAndEachOfItsSpns()
         ' The sample workbook lies beside the plug-in, where the program looks for it.
@@ -18,6 +22,15 @@ Public Class ReferenceTests
             Assert.Contains("SPN: Actual Engine - Percent Torque", Text)
             Assert.DoesNotContain("Coolant", Text)
             Assert.Equal(2, Text.Split({"SPN: "}, StringSplitOptions.None).Length - 1)
+
+            ' Only the rows of the PGN itself: not 65256 for 256, nor a row with 0 in another
+            ' column for 0.
+            Form.TextBox2.Text = "256"
+            Form.Button1.PerformClick()
+            Assert.Equal({"Transmission Gear Shift Inhibit Request"}, SpnNames(Form.TextBox1.Text))
+            Form.TextBox2.Text = "0"
+            Form.Button1.PerformClick()
+            Assert.Equal({"Engine Requested Speed/Speed Limit"}, SpnNames(Form.TextBox1.Text))
 
             Form.TextBox2.Text = "12345"
             Form.Button1.PerformClick()

@@ -50,9 +50,8 @@ Public Class Form1
             Dim StringToDisp As String = vbCrLf & vbCrLf & vbCrLf & vbCrLf
 
 
-            ' LookAt is not passed, so Excel reuses its last setting and may match part of a
-            ' cell's text.
-            rSearchRange = worksheet.Columns(5).Cells.Find(TextBox2.Text)
+            ' Only a whole cell matches, so 256 does not find 65256.
+            rSearchRange = worksheet.Columns(5).Cells.Find(TextBox2.Text, LookAt:=XlLookAt.xlWhole)
 
             ' With no match, TextBox1 shows only the four leading blank lines.
             If rSearchRange IsNot Nothing Then
@@ -87,7 +86,7 @@ Public Class Form1
                 StringToDisp = StringToDisp & "-" & vbCrLf & vbCrLf
 
                 ' Continues the search that Find began on column 5.
-                rSearchRange = worksheet.Cells.FindNext(rSearchRange)
+                rSearchRange = worksheet.Columns(5).Cells.FindNext(rSearchRange)
             Loop
 
             TextBox1.Text = StringToDisp

@@ -3,6 +3,11 @@
 ' content) and their cells searched here.
 Imports ExcelDataReader
 
+Public Enum XlLookAt
+    xlWhole = 1
+    xlPart = 2
+End Enum
+
 Public Class Application
     Public ReadOnly Workbooks As New Workbooks
 
@@ -59,10 +64,10 @@ Public Class Worksheet
     ''' </summary>
     Friend ReadOnly Rows As New List(Of Object())
     ''' <summary>
-    ''' The range and text of the last Find, which FindNext continues.
+    ''' The text of the last Find, and whether it matches whole cells, which FindNext continues.
     ''' </summary>
-    Friend LastFindRange As Range
     Friend LastFindWhat As String
+    Friend LastFindWhole As Boolean
 
     Public ReadOnly Property Cells() As Range
         Get
@@ -135,21 +140,22 @@ Public Class Range
     End Function
 
     ''' <summary>
-    ''' The first cell of this range, by rows and then columns, whose text contains What (case
-    ''' ignored); Nothing when none does.
+    ''' The first cell of this range, by rows and then columns, whose text contains What, or with
+    ''' LookAt xlWhole equals it (case ignored); Nothing when none does.
     ''' </summary>
-    Public Function Find(ByVal What As Object) As Range
-        Sheet.LastFindRange = Me
+    Public Function Find(ByVal What As Object, Optional ByVal LookAt As XlLookAt = XlLookAt.xlPart) As Range
         Sheet.LastFindWhat = CStr(What)
+        Sheet.LastFindWhole = LookAt = XlLookAt.xlWhole
         Return FindAfter(0, 0)
     End Function
 
     ''' <summary>
-    ''' Continues the last Find after the cell After, wrapping round to the first match.
+    ''' Continues the last Find in this range after the cell After, wrapping round to the first
+    ''' match.
     ''' </summary>
     Public Function FindNext(ByVal After As Range) As Range
-        Dim Found As Range = Sheet.LastFindRange.FindAfter(After.CellRow, After.Column)
-        If Found Is Nothing Then Found = Sheet.LastFindRange.FindAfter(0, 0)
+        Dim Found As Range = FindAfter(After.CellRow, After.Column)
+        If Found Is Nothing Then Found = FindAfter(0, 0)
         Return Found
     End Function
 
@@ -158,7 +164,8 @@ Public Class Range
             Dim Cells() As Object = Sheet.Rows(r - 1)
             For c As Integer = 1 To Cells.Length
                 If (Column = 0 OrElse c = Column) AndAlso (r > AfterRow OrElse c > AfterColumn) AndAlso Cells(c - 1) IsNot Nothing AndAlso
-                   Cells(c - 1).ToString.IndexOf(Sheet.LastFindWhat, StringComparison.OrdinalIgnoreCase) >= 0 Then
+                   If(Sheet.LastFindWhole, String.Equals(Cells(c - 1).ToString, Sheet.LastFindWhat, StringComparison.OrdinalIgnoreCase),
+                      Cells(c - 1).ToString.IndexOf(Sheet.LastFindWhat, StringComparison.OrdinalIgnoreCase) >= 0) Then
                     Return New Range(Sheet, c, r)
                 End If
             Next
