@@ -293,7 +293,9 @@ SkipDisplay:
     End Sub
 
     Private Function measure_string(ByVal in_text As String, ByVal Font As Font) As Drawing.SizeF
-        Return Me.ListView1.CreateGraphics.MeasureString(in_text, Font)
+        Using g As Graphics = Me.ListView1.CreateGraphics
+            Return g.MeasureString(in_text, Font)
+        End Using
     End Function
 
 
@@ -381,11 +383,12 @@ SkipDisplay:
             dlgSave.FilterIndex = 2
             dlgSave.RestoreDirectory = True
 
+            ' On cancel no file is written.
             If dlgSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 FileName = dlgSave.FileName
+            Else
+                Return
             End If
-            ' On cancel FileName stays Nothing. The constructor then throws, and the Catch ends
-            ' the export with no file written.
             writer = New System.IO.StreamWriter(FileName)
 
             ' Write out headings
@@ -408,7 +411,7 @@ SkipDisplay:
             writer.Close()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

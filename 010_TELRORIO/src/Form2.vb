@@ -482,8 +482,9 @@ Public Class Form2
         ' was right-clicked. The CType to Label would throw if the menu were ever attached to a
         ' control of another type.
         Dim iLabel As Label = CType(CType(CType(sender, Windows.Forms.ToolStripMenuItem).Owner, Windows.Forms.ContextMenuStrip).SourceControl, Windows.Forms.Label)
-        ' InputBox returns "" when cancelled, so cancelling leaves the label with an empty name.
-        iLabel.Text = InputBox("enter new name", , iLabel.Text)
+        ' InputBox returns "" when cancelled, so an empty answer keeps the old name.
+        Dim NewName As String = InputBox("enter new name", , iLabel.Text)
+        If NewName <> "" Then iLabel.Text = NewName
     End Sub
 
     Private Sub ChangeColorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeColorToolStripMenuItem.Click
@@ -675,7 +676,7 @@ Public Class Form2
 
     ''' <summary>
     ''' Writes one line per control in TableLayoutPanel1, including the header labels and the text
-    ''' boxes. Any exception is caught and the method returns with no message.
+    ''' boxes. Any exception is shown in a message; cancelling the dialog writes nothing.
     ''' </summary>
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         Try
@@ -690,6 +691,8 @@ Public Class Form2
 
             If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 filename = saveFileDialog1.FileName
+            Else
+                Return
             End If
 
             Dim objWriter As New System.IO.StreamWriter(filename)
@@ -712,6 +715,7 @@ Public Class Form2
             objWriter.Close()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -731,35 +735,34 @@ Public Class Form2
 
             If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 filename = saveFileDialog1.FileName
+            Else
+                Return
             End If
-            Dim reader As System.IO.StreamReader
+            Using reader As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(filename)
+                While Not reader.EndOfStream
+                    Dim line = reader.ReadLine
+                    ' A line with fewer than four fields makes ary(2) or ary(3) throw. The outer Catch
+                    ' then ends the load and shows the error, so the lines after it are not read.
+                    Dim ary As String() = Split(line, ":")
 
-            reader = My.Computer.FileSystem.OpenTextFileReader(filename)
-
-            While Not reader.EndOfStream
-                Dim line = reader.ReadLine
-                ' A line with fewer than four fields makes ary(2) or ary(3) throw. The outer Catch
-                ' then ends the load, so the lines after it are not read.
-                Dim ary As String() = Split(line, ":")
-
-                For Each c As Control In Me.Controls
-                    If (c.Name = "TableLayoutPanel1") Then
-                        For Each c2 As Control In c.Controls
-                            If (c2.Name = ary(0)) Then
-                                c2.Text = ary(1)
-                                ' The saved ToArgb integer includes alpha, so FromArgb brings back
-                                ' the same colour, transparency included.
-                                c2.BackColor = Color.FromArgb(ary(2))
-                                c2.ForeColor = Color.FromArgb(ary(3))
-                            End If
-                        Next
-                    End If
-                Next
-            End While
-
-            reader.Close()
+                    For Each c As Control In Me.Controls
+                        If (c.Name = "TableLayoutPanel1") Then
+                            For Each c2 As Control In c.Controls
+                                If (c2.Name = ary(0)) Then
+                                    c2.Text = ary(1)
+                                    ' The saved ToArgb integer includes alpha, so FromArgb brings back
+                                    ' the same colour, transparency included.
+                                    c2.BackColor = Color.FromArgb(ary(2))
+                                    c2.ForeColor = Color.FromArgb(ary(3))
+                                End If
+                            Next
+                        End If
+                    Next
+                End While
+            End Using
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

@@ -50,8 +50,8 @@ Public Class OptimizedFreeListView
                         ' Each item's left 2 pixels stay in the fill area.
                         g.ExcludeClip(New Rectangle(li.Bounds.Left + 2, li.Bounds.Top, li.Bounds.Width - 2, li.Bounds.Height))
                     Next
-                    Using br As New SolidBrush(BackColor)
-                        g.FillRegion(br, g.Clip)
+                    Using br As New SolidBrush(BackColor), Clip As Region = g.Clip
+                        g.FillRegion(br, Clip)
                         g.Dispose()
                     End Using
                 Case WM_MOUSEACTIVATE, WM_LBUTTONDOWN, WM_RBUTTONDOWN, WM_MBUTTONDOWN
