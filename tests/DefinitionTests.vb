@@ -57,6 +57,16 @@ Public Class DefinitionTests
     End Sub
 
     <Fact>
+    Public Sub MessagesKeepTheirOwnSignalsWhenTheSignalNumbersRepeat()
+        Dim Main As frmMain = LoadFile("msg_1.name=Status", "msg_1.type=1", "msg_1.id0=24", "msg_1.id1=255", "msg_1.id2=16", "msg_1.id3=32",
+            "msg_1.iso_1.name=Speed", "msg_1.iso_1.type=4", "msg_1.iso_1.para=0",
+            "msg_2.name=Temps", "msg_2.type=1", "msg_2.id0=24", "msg_2.id1=255", "msg_2.id2=17", "msg_2.id3=32",
+            "msg_2.iso_1.name=Oil", "msg_2.iso_1.type=4", "msg_2.iso_1.para=2")
+        Assert.Equal({"Speed", "Oil"}, Main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"Status", "Temps"}, Main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+    End Sub
+
+    <Fact>
     Public Sub ANonNumericValueShowsAMessageAndTheHostGoesOn()
         Dim Main As frmMain = StartHost()
         Dim Shown As Boolean = ReadDialog(Of Form, Boolean)(Sub() LoadFile("msg_1.name=Status", "msg_1.type=one"), Function(Dialog) True)

@@ -29,11 +29,12 @@ Public NotInheritable Class AboutBox1
         Dim BHI As New frmBuilds
         ' The manifest name must match the embedded file exactly, including the DordaVik
         ' namespace prefix.
-        Dim mstr As System.IO.Stream = Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("DordaVik.!history.txt"), sr As New System.IO.StreamReader(mstr)
-        While sr.EndOfStream = False
-            Dim tempLine As String = sr.ReadLine
-            BHI.RichTextBox1.AppendText(tempLine + vbNewLine)
-        End While
+        Using mstr As System.IO.Stream = Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("DordaVik.!history.txt"), sr As New System.IO.StreamReader(mstr)
+            While sr.EndOfStream = False
+                Dim tempLine As String = sr.ReadLine
+                BHI.RichTextBox1.AppendText(tempLine + vbNewLine)
+            End While
+        End Using
         ' The window title shows the running build, so it can be compared with the history
         ' entries.
         BHI.Text = "This Build: " & My.Application.Info.Version.ToString

@@ -286,7 +286,9 @@ Public Class frmMonitor
     End Sub
 
     Private Function measure_string(ByVal in_text As String, ByVal Font As System.Drawing.Font) As SizeF
-        Return ListView1.CreateGraphics().MeasureString(in_text, Font)
+        Using g As Graphics = ListView1.CreateGraphics()
+            Return g.MeasureString(in_text, Font)
+        End Using
     End Function
     ''' <summary>
     ''' Sets each column wide enough for a sample of its longest expected text plus one spare

@@ -408,6 +408,9 @@ Module modQuariza
                                 ' lines. A prefix that comes back later opens a second record.
                                 If firstHead <> sSubs(0) Then
                                     firstHead = sSubs(0)
+                                    ' Its first iso_ prefix opens a signal record, whatever the
+                                    ' previous message's last one was.
+                                    secondHead = ""
                                     ReDim Preserve importMRecords(importMRecords.GetUpperBound(0) + 1)
                                     iEnd = importMRecords.GetUpperBound(0)
                                     iMsgSearch += 1
@@ -442,8 +445,7 @@ Module modQuariza
                             '*****************************************************
                             If sSubs(1).StartsWith("iso_") Then
                                 ' Signals follow the same rule: a new record opens only when the
-                                ' iso_ prefix differs from the last one seen, even across
-                                ' messages.
+                                ' iso_ prefix differs from the last one seen in this message.
                                 If secondHead <> sSubs(1) Then
                                     secondHead = sSubs(1)
                                     ReDim Preserve importIRecords(importIRecords.GetUpperBound(0) + 1)
@@ -497,6 +499,7 @@ Module modQuariza
                 End If
             End If
         Loop
+        textStream.Close()
         Console.WriteLine("IMPORT_MSG: " + CStr(importMRecords.GetUpperBound(0)))
         Console.WriteLine("IMPORT_ISO: " + CStr(importIRecords.GetUpperBound(0)))
 
