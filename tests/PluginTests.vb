@@ -39,6 +39,17 @@ Public Class PluginTests
             Dim Request As String = TagOf(&H18, &HEF, Device, &HD1)
             Assert.True(PumpUntil(Function() cCanMessages.Contains(Request)))
             Assert.Equal(&HFC, cCanMessages(Request).Data(3))
+
+            ' Auto-step stays on the last output when its calibration ends, and the rest of that
+            ' reply, the saving flag, is still read.
+            Form.CheckBox6.Checked = True
+            Form.numID.Value = Form.numID.Maximum
+            Dim Reply As Byte() = {&H18, &HEF, &HD1, Device}
+            Call New clsHost().SendCAN(Reply, New Byte() {&HE4, &HFF, &HFF, &HFF, &HFF, &HF7, &HF4, 1}, True, False)
+            Assert.True(PumpUntil(Function() Form.Label2.Text = "500"))
+            Call New clsHost().SendCAN(Reply, New Byte() {&HE4, &HFF, &HFF, &HFF, &HFF, &HDF, &HFF, &HFF}, True, False)
+            Assert.True(PumpUntil(Function() Form.CheckBox5.Checked))
+            Assert.Equal(Form.numID.Maximum, Form.numID.Value)
         Finally
             Plugin.Close()
         End Try

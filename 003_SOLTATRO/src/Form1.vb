@@ -185,10 +185,10 @@ Public Class Form1
                     End If
                 Else
                     ' The index moves on only when calibration has just ended after a nonzero
-                    ' reading, so each finished output steps it once. Setting numID also updates
-                    ' CalOutput through its ValueChanged handler.
+                    ' reading, so each finished output steps it once, up to numID's maximum.
+                    ' Setting numID also updates CalOutput through its ValueChanged handler.
                     If OutCalibrating = True AndAlso SeenFeedback Then
-                        If CheckBox6.Checked Then
+                        If CheckBox6.Checked AndAlso CalOutput < numID.Maximum Then
                             CalOutput += 1
                             numID.Value = CalOutput
                         End If
