@@ -13,6 +13,9 @@ Public Class HostTests
         cCanMessages.Add(Msg, Msg.Tag)
         Using Monitor As New frmMonitor
             Monitor.Show()
+            Using g As Graphics = Monitor.ListView1.CreateGraphics
+                Assert.True(Monitor.ListView1.Columns(11).Width >= g.MeasureString("65535", Monitor.ListView1.Font).Width)
+            End Using
             Monitor.UpdateDiplay()
             Dim Row As ListViewItem = Monitor.ListView1.Items(0)
             Assert.Equal("18EF0102", Row.Text)

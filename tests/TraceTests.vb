@@ -13,6 +13,10 @@ Public Class TraceTests
         Dim Plugin As IPlugin = OpenPlugin("RAW CAN RX")
         Try
             Dim Form As JALLETOR_RAW_CAN_RX.Form1 = JALLETOR_RAW_CAN_RX.Module1.frmPlugin
+            ' The Time column fits a frame that came a minute after the one before.
+            Using g As Graphics = Form.ListView1.CreateGraphics
+                Assert.True(Form.ListView1.Columns(11).Width >= g.MeasureString("65535", Form.ListView1.Font).Width)
+            End Using
             cCanMessages.Clear()
             Send(New Byte() {&H18, &HEF, 1, 2}, 10, 255)
             Send(New Byte() {&H18, &HEF, 1, 2}, 11, 255)

@@ -237,7 +237,9 @@ Public Class Form1
         End Try
     End Sub
     Private Function measure_string(ByVal in_text As String, ByVal Font As Font) As SizeF
-        Return ListView1.CreateGraphics.MeasureString(in_text, Font)
+        Using g As Graphics = ListView1.CreateGraphics
+            Return g.MeasureString(in_text, Font)
+        End Using
     End Function
     Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         ' Widths are recomputed on load so they match the font in use, not the fixed designer
@@ -280,7 +282,7 @@ Public Class Form1
         ListView1.Columns(10).Width = CInt(measure_string("255X", F).Width)
 
         '"Time
-        ListView1.Columns(11).Width = CInt(measure_string("255X", F).Width)
+        ListView1.Columns(11).Width = CInt(measure_string("1000000X", F).Width)
 
         '"Count
         ListView1.Columns(12).Width = CInt(measure_string("1000000X", F).Width)

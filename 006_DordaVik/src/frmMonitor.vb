@@ -292,8 +292,8 @@ Public Class frmMonitor
     End Function
     ''' <summary>
     ''' Sets each column wide enough for a sample of its longest expected text plus one spare
-    ''' character. The ID sample fits an eight-digit extended ID, and the count sample fits seven
-    ''' digits.
+    ''' character. The ID sample fits an eight-digit extended ID, and the time and count samples fit
+    ''' seven digits.
     ''' </summary>
     Public Sub ResizeListview(ByVal F As Font)
         ListView1.Columns(0).Width = measure_string("FFFFFFFFX", F).Width
@@ -307,7 +307,7 @@ Public Class frmMonitor
         ListView1.Columns(8).Width = measure_string("255X", F).Width
         ListView1.Columns(9).Width = measure_string("255X", F).Width
         ListView1.Columns(10).Width = measure_string("255X", F).Width
-        ListView1.Columns(11).Width = measure_string("255X", F).Width
+        ListView1.Columns(11).Width = measure_string("1000000X", F).Width
         ListView1.Columns(12).Width = measure_string("1000000X", F).Width
     End Sub
 
