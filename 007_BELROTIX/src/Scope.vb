@@ -141,6 +141,7 @@ Public Class Scope
         If (settingsForm.DialogResult = Windows.Forms.DialogResult.OK) Then
             tmrGraph.Interval = CInt(settingsForm.NumericUpDown1.Value)
         End If
+        settingsForm.Dispose()
 
     End Sub
 
@@ -183,6 +184,9 @@ Public Class Scope
             ' Offset 0.
             scope_gfx.DrawString((GridSize - i) * (scopeImage.Height / GridSize), f, b, New Point(0, x)) 'write in the numbers
         Next
+        gridPen.Dispose()
+        f.Dispose()
+        b.Dispose()
 
     End Sub
 
@@ -237,6 +241,7 @@ Public Class Scope
             ' Saves the full bitmap whatever the zoom.
             scopeImage.Save(SaveDialog.FileName, Drawing.Imaging.ImageFormat.Jpeg)
         End If
+        SaveDialog.Dispose()
 
 
     End Sub
