@@ -12,10 +12,9 @@ Public Class TimerTests
     End Sub
 
     Private Shared Function OpenTimer() As IPlugin
-        Dim Plugin As IPlugin = OpenPlugin("CAN Timer")
         JALLETOR_TIMER.Module1.cCanMessages.Clear()
         cCanMessages.Clear()
-        Return Plugin
+        Return OpenPlugin("CAN Timer")
     End Function
 
     <Fact>
@@ -105,6 +104,14 @@ Public Class TimerTests
             Assert.Equal(1, CInt(cCanMessages(First).Count))
             Assert.Equal(1, CInt(cCanMessages(Second).Count))
 
+            Form.txtLoops.Text = ""
+            Form.btnAddCanMessage.PerformClick()
+            Assert.Equal(0, CType(JALLETOR_TIMER.Module1.cCanMessages(3), JALLETOR_TIMER.CanMessage).Loops)
+            ' Reopened, the window lists the messages it still holds.
+            Plugin.Close()
+            Plugin = OpenPlugin("CAN Timer")
+            Form = JALLETOR_TIMER.Module1.frmPlugin
+            Assert.Equal({"0CFF0001 01", "0CFF0002 02", "0CFF0002 02"}, Form.lstMessages.Items.Cast(Of String))
             Form.btnClearMessages.PerformClick()
             Form.btnRemoveLastMessage.PerformClick()
             Form.btnTransmit.PerformClick()

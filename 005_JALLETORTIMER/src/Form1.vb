@@ -4,7 +4,8 @@ Public Class Form1
         Dim CanMsg As New CanMessage
         CanMsg.ID = txtID.Text
         CanMsg.StrMessage = txtMessage.Text
-        CanMsg.Loops = txtLoops.Text
+        ' Val reads an empty loops field as 0, one send.
+        CanMsg.Loops = Val(txtLoops.Text)
         CanMsg.SendingDelay = numDelay.Value
         ' The Collection is one-based, and keying each entry by its position keeps keys in step
         ' with indexes while items are added or removed only at the end.
@@ -123,6 +124,15 @@ Public Class Form1
         Me.btnStop.Enabled = False
         Me.btnTransmit.Enabled = True
         Me.lstMessages.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' The list outlives the window, so a reopened window shows the messages it will send.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        For Each CanMsg As CanMessage In Module1.cCanMessages
+            lstMessages.Items.Add(CanMsg.ID & " " & CanMsg.StrMessage)
+        Next
     End Sub
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
