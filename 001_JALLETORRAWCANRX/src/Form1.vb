@@ -54,7 +54,7 @@ Public Class Form1
 
         Return RetVal
     End Function
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUpdate.Tick
+    Private Sub tmrUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUpdate.Tick
         UpdateDiplay()
 
     End Sub
