@@ -6,7 +6,6 @@ namespace JALLETOR.Interfaces
     public interface IPlugin
     {
         // interfaces from JALLETOR
-        // Methods
         void Initialize(IHost Host, string HostClassName);
         string PartNumber { get; }
         string Name { get; }
