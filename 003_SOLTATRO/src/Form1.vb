@@ -268,8 +268,8 @@ Public Class Form1
         data(5) = &HF7
         ' The current goes out low byte first: 50.0 A becomes 500, so data(6) = 244 (&HF4) and
         ' data(7) = 1. Each byte must fit in 0 to 255, so LoadCurrent is limited to 0 to 65535.
-        data(6) = Math.Floor(LoadCurrent Mod 256)
-        data(7) = Math.Floor(LoadCurrent / 256)
+        data(6) = LoadCurrent Mod 256
+        data(7) = LoadCurrent \ 256
 
         SendCANMessage(pgn, data)
     End Sub
@@ -300,7 +300,7 @@ Public Class Form1
         CalibrateOutput(CalOutput, Convert.ToInt32(numMode.Value), amps)
     End Sub
 
-    Private Sub NumericUpDown4_ValueChanged(sender As Object, e As EventArgs) Handles numID.ValueChanged
+    Private Sub numID_ValueChanged(sender As Object, e As EventArgs) Handles numID.ValueChanged
         CalOutput = numID.Value
     End Sub
 
