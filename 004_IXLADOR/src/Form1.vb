@@ -13,7 +13,7 @@ Public Class Form1
     ''' This runs every TransmitTimer.Interval ms, which the designer sets to 10. The Checked test
     ''' keeps a tick from sending unless transmission is enabled.
     ''' </summary>
-    Private Sub tmrUpdate_Tick(sender As Object, e As EventArgs) Handles TransmitTimer.Tick
+    Private Sub TransmitTimer_Tick(sender As Object, e As EventArgs) Handles TransmitTimer.Tick
 
         If CheckBox19.Checked Then   ' enabled (manual) transmission
 
@@ -46,7 +46,7 @@ Public Class Form1
     ''' <summary>
     ''' The timer runs exactly while CheckBox19 is checked.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox19.CheckedChanged
+    Private Sub CheckBox19_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox19.CheckedChanged
 
         Dim objThis As CheckBox = CType(sender, CheckBox)
         TransmitTimer.Enabled = objThis.Checked
@@ -157,14 +157,14 @@ Public Class Form1
 
         ' This rewrites all eight data boxes from PairOutputBytes and replaces any hex entry or
         ' slider bytes. Whichever of this or UpdateDataBytes ran last decides what is sent.
-        numsD0.Value = CInt(PairOutputBytes(0))
-        numsD1.Value = CInt(PairOutputBytes(1))
-        numsD2.Value = CInt(PairOutputBytes(2))
-        numsD3.Value = CInt(PairOutputBytes(3))
-        numsD4.Value = CInt(PairOutputBytes(4))
-        numsD5.Value = CInt(PairOutputBytes(5))
-        numsD6.Value = CInt(PairOutputBytes(6))
-        numsD7.Value = CInt(PairOutputBytes(7))
+        numsD0.Value = PairOutputBytes(0)
+        numsD1.Value = PairOutputBytes(1)
+        numsD2.Value = PairOutputBytes(2)
+        numsD3.Value = PairOutputBytes(3)
+        numsD4.Value = PairOutputBytes(4)
+        numsD5.Value = PairOutputBytes(5)
+        numsD6.Value = PairOutputBytes(6)
+        numsD7.Value = PairOutputBytes(7)
 
     End Sub
 
@@ -206,7 +206,7 @@ Public Class Form1
             OutMsgData(1) = CByte(TrackBar1.Value Mod 256)
             ' With Maximum 4095 the quotient is at most 15, so CByte cannot overflow. A Maximum
             ' above 65535 would overflow it.
-            OutMsgData(0) = CByte(Math.Floor(TrackBar1.Value / 256))
+            OutMsgData(0) = CByte(TrackBar1.Value \ 256)
         Else
             OutMsgData(1) = 0 
             OutMsgData(0) = 0
@@ -214,7 +214,7 @@ Public Class Form1
 
         If ChannelButton2.BackColor = Color.Green Then
             OutMsgData(3) = CByte(TrackBar2.Value Mod 256)
-            OutMsgData(2) = CByte(Math.Floor(TrackBar2.Value / 256))
+            OutMsgData(2) = CByte(TrackBar2.Value \ 256)
         Else
             OutMsgData(3) = 0
             OutMsgData(2) = 0
@@ -222,7 +222,7 @@ Public Class Form1
 
         If ChannelButton3.BackColor = Color.Green Then
             OutMsgData(5) = CByte(TrackBar3.Value Mod 256)
-            OutMsgData(4) = CByte(Math.Floor(TrackBar3.Value / 256))
+            OutMsgData(4) = CByte(TrackBar3.Value \ 256)
         Else
             OutMsgData(5) = 0
             OutMsgData(4) = 0
@@ -230,20 +230,20 @@ Public Class Form1
 
         If ChannelButton4.BackColor = Color.Green Then
             OutMsgData(7) = CByte(TrackBar4.Value Mod 256)
-            OutMsgData(6) = CByte(Math.Floor(TrackBar4.Value / 256))
+            OutMsgData(6) = CByte(TrackBar4.Value \ 256)
         Else
             OutMsgData(7) = 0
             OutMsgData(6) = 0
         End If
 
-        numsD0.Value = CInt(OutMsgData(0))
-        numsD1.Value = CInt(OutMsgData(1))
-        numsD2.Value = CInt(OutMsgData(2))
-        numsD3.Value = CInt(OutMsgData(3))
-        numsD4.Value = CInt(OutMsgData(4))
-        numsD5.Value = CInt(OutMsgData(5))
-        numsD6.Value = CInt(OutMsgData(6))
-        numsD7.Value = CInt(OutMsgData(7))
+        numsD0.Value = OutMsgData(0)
+        numsD1.Value = OutMsgData(1)
+        numsD2.Value = OutMsgData(2)
+        numsD3.Value = OutMsgData(3)
+        numsD4.Value = OutMsgData(4)
+        numsD5.Value = OutMsgData(5)
+        numsD6.Value = OutMsgData(6)
+        numsD7.Value = OutMsgData(7)
 
         ' The labels show the raw slider value even when the channel is off and its bytes are
         ' zero.
