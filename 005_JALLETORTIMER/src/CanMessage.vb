@@ -20,10 +20,10 @@ Public Class CanMessage
         For i As Integer = 0 To 3
             Msg.ID(i) = CByte((Identifier >> (24 - 8 * i)) And &HFF)
         Next
-        Dim Hex As String = StrMessage.Replace(" ", "")
-        Msg.DL = CByte(Hex.Length \ 2)
+        Dim HexDigits As String = StrMessage.Replace(" ", "")
+        Msg.DL = CByte(HexDigits.Length \ 2)
         For i As Integer = 0 To Msg.DL - 1
-            Msg.Data(i) = Convert.ToByte(Hex.Substring(2 * i, 2), 16)
+            Msg.Data(i) = Convert.ToByte(HexDigits.Substring(2 * i, 2), 16)
         Next
         Return Msg
     End Function

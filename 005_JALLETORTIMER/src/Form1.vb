@@ -74,7 +74,7 @@ Public Class Form1
 
         Else
             'Delay Message
-            If iAggregateTime >= CType(Module1.cCanMessages.Item(iMsgSelectIndex + 1), CanMessage).SendingDelay Then
+            If iAggregateTime >= iSendingDelay Then
                 iMsgSelectIndex += 1
                 iAggregateTime = 0
                 iLoopsCompleted = 0
@@ -101,7 +101,7 @@ Public Class Form1
         ' Transmit starts from the first message.
         iTotalTime += Tmr.Interval
         If CType(Tmr.Tag, Integer) <> 0 Then
-            If (iTotalTime >= CInt(CType(Tmr.Tag, Integer))) Then
+            If (iTotalTime >= CType(Tmr.Tag, Integer)) Then
                 btnStop_Click(Tmr, EventArgs.Empty)
             End If
 
