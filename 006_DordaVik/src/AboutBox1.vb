@@ -44,7 +44,7 @@ Public NotInheritable Class AboutBox1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim temp As New frmEULA()
-        temp.ShowDialog()
+        Dim EULA As New frmEULA()
+        EULA.ShowDialog()
     End Sub
 End Class

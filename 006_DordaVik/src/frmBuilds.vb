@@ -1,12 +1,12 @@
 Public Class frmBuilds
     Public SaveOnModify As Boolean
 
-    Public OldTest As String
+    Public OldText As String
 
     Private Sub frmBuilds_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ' Set SaveOnModify and the text before Show; otherwise OldTest stays Nothing.
+        ' Set SaveOnModify and the text before Show; otherwise OldText stays Nothing.
         If SaveOnModify Then
-            OldTest = RichTextBox1.Text
+            OldText = RichTextBox1.Text
         End If
     End Sub
 End Class

@@ -35,25 +35,23 @@ Public Class frmTransmitter
         PluginCANBufferFull = True
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bSend.Click
+    Private Sub bSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bSend.Click
         SendMessage()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim uData(3) As Byte
-        Dim uBuff(7) As Byte
         ' Rewritten on every tick, so a NAME title set by an import shows only until the next
         ' tick.
         Me.Text = "CAN Transmitter " & FileName
         ' Static keeps the count between ticks; unchecking repeat leaves it where it stopped.
-        Static dacount As Integer
+        Static RepeatTicks As Integer
 
         If cbRepeat.Checked Then
-            dacount += 1
+            RepeatTicks += 1
             ' Counts 10 ms timer ticks, not milliseconds: the default of 5 sends about every 50 ms
             ' and the maximum of 255 about every 2.55 s. A value of 0 sends on every tick.
-            If dacount >= numTime.Value Then
-                dacount = 0
+            If RepeatTicks >= numTime.Value Then
+                RepeatTicks = 0
                 SendMessage()
             End If
         End If
@@ -72,7 +70,6 @@ Public Class frmTransmitter
 
         Dim file As System.IO.StreamWriter
         file = New System.IO.StreamWriter(path)
-        Dim uBuff(7) As Byte
         file.WriteLine("NAME=" & FileName)
         ' Values are written in decimal even though the controls show hex, matching the decimal
         ' parse on import.
