@@ -283,7 +283,7 @@ Module modQuariza
                             ElseIf (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_0_BITS) = QUARIZA_BIT_PAIR_0_FAULT Then
                                 CrunchIso = 2
                             Else
-                                CrunchIso = CInt(0)
+                                CrunchIso = 0
                             End If
                         Case Is = 1
                             If (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_1_BITS) = QUARIZA_BIT_PAIR_1 Then
@@ -291,7 +291,7 @@ Module modQuariza
                             ElseIf (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_1_BITS) = QUARIZA_BIT_PAIR_1_FAULT Then
                                 CrunchIso = 2
                             Else
-                                CrunchIso = CInt(0)
+                                CrunchIso = 0
                             End If
                         Case Is = 2
                             If (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_2_BITS) = QUARIZA_BIT_PAIR_2 Then
@@ -299,7 +299,7 @@ Module modQuariza
                             ElseIf (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_2_BITS) = QUARIZA_BIT_PAIR_2_FAULT Then
                                 CrunchIso = 2
                             Else
-                                CrunchIso = CInt(0)
+                                CrunchIso = 0
                             End If
                         Case Is = 3
                             If (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_3_BITS) = QUARIZA_BIT_PAIR_3 Then
@@ -307,7 +307,7 @@ Module modQuariza
                             ElseIf (mRecord_IN.Data(iRecord_IN.ParamA) And QUARIZA_BIT_PAIR_3_BITS) = QUARIZA_BIT_PAIR_3_FAULT Then
                                 CrunchIso = 2
                             Else
-                                CrunchIso = CInt(0)
+                                CrunchIso = 0
                             End If
                     End Select
                 Case QUARIZA_IRecord_types.i_4_Bit
@@ -317,7 +317,7 @@ Module modQuariza
                         Case Is = 0
                             CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamA) And &HF)
                         Case Is = 1
-                            CrunchIso = ((mRecord_IN.Data(iRecord_IN.ParamA) And &HF0) >> CInt(4))
+                            CrunchIso = ((mRecord_IN.Data(iRecord_IN.ParamA) And &HF0) >> 4)
                     End Select
 
                 Case QUARIZA_IRecord_types.i_8_Bit
@@ -326,19 +326,19 @@ Module modQuariza
                     ' Data(ParamB) supplies the high eight bits and the top two bits of
                     ' Data(ParamA) the low two. With &H12 and &HC0 this gives (&H1200 + &HC0) >> 6
                     ' = 75.
-                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) * CInt(&H100) + (mRecord_IN.Data(iRecord_IN.ParamA) And &HC0)) >> CInt(6)
+                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) * &H100 + (mRecord_IN.Data(iRecord_IN.ParamA) And &HC0)) >> 6
                 Case QUARIZA_IRecord_types.i_10_Bit_2
                     ' The low two bits of Data(ParamB) become bits 8 and 9, and Data(ParamA) the
                     ' low byte. With &H03 and &HFF this gives 1023.
-                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) And &H3) * CInt(&H100) + mRecord_IN.Data(iRecord_IN.ParamA)
+                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) And &H3) * &H100 + mRecord_IN.Data(iRecord_IN.ParamA)
                 Case QUARIZA_IRecord_types.i_16_Bit
                     ' Data(ParamB) is the high byte and Data(ParamA) the low byte, so &H01 and
                     ' &H02 give 258.
-                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) * CInt(&H100) + mRecord_IN.Data(iRecord_IN.ParamA))
+                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) * &H100 + mRecord_IN.Data(iRecord_IN.ParamA))
                 Case QUARIZA_IRecord_types.i_24_Bit
                     ' Data(ParamB) is the top byte, Data(ParamA + 1) the middle and Data(ParamA)
                     ' the low. With &H01, &H02 and &H03 this gives &H010203 = 66051.
-                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) * CInt(&H10000) + mRecord_IN.Data(iRecord_IN.ParamA + 1) * CInt(&H100) + mRecord_IN.Data(iRecord_IN.ParamA))
+                    CrunchIso = (mRecord_IN.Data(iRecord_IN.ParamB) * &H10000 + mRecord_IN.Data(iRecord_IN.ParamA + 1) * &H100 + mRecord_IN.Data(iRecord_IN.ParamA))
                 Case QUARIZA_IRecord_types.i_64_Bit
                     ' Reads Data(0) to Data(7) as one 64-bit value in the machine's byte order and
                     ' keeps bits ParamA to ParamB inclusive. The left shift by 63 - ParamB drops
@@ -346,7 +346,7 @@ Module modQuariza
                     ' those below ParamA. With ParamA 4 and ParamB 11 it shifts left 52 and right
                     ' 56, leaving 8 bits. Shift counts are taken modulo 64, so this holds only for
                     ' 0 <= ParamA <= ParamB <= 63.
-                    CrunchIso = CLng(BitConverter.ToUInt64(mRecord_IN.Data, 0) << ((64 - CInt(iRecord_IN.ParamB) - 1)) >> ((64 - CInt(iRecord_IN.ParamB) - 1) + CInt(iRecord_IN.ParamA)))
+                    CrunchIso = CLng(BitConverter.ToUInt64(mRecord_IN.Data, 0) << (64 - iRecord_IN.ParamB - 1) >> (64 - iRecord_IN.ParamB - 1 + iRecord_IN.ParamA))
                 ' An unknown type leaves the result 0, and that 0 is still stored as CatalogValue.
                 Case Else
 
