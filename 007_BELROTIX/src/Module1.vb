@@ -28,7 +28,7 @@ Module Module1
         Public Offset As Integer
         Public Value As Integer
         Public Feedback As Integer
-        Public PrevPos As Integer 'previous y postion
+        Public PrevPos As Integer 'previous y position
         Public Configured As Boolean
     End Class
 

@@ -13,20 +13,20 @@ Public Class Scope
     Dim TheMs As Integer
 
     ''' <summary>
-    ''' The 5000 x 5000 bitmap matches Scope_H, Scope_W and the picture box size, so trace y and
-    ''' grid labels line up. At 32 bits per pixel it holds about 100 MB.
+    ''' The bitmap is Scope_W by Scope_H, the picture box size, so trace y and grid labels line
+    ''' up. At 32 bits per pixel it holds about 100 MB.
     ''' </summary>
-    Dim scopeImage As New Bitmap(5000, 5000)
+    Dim scopeImage As New Bitmap(Scope_W, Scope_H)
     Dim scope_gfx As Graphics = Graphics.FromImage(scopeImage)
 
     Dim tt As New ToolTip
     Dim TipString As String = ""
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Scope_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ClosePlugin()
     End Sub
 
-    Private Sub tmrUpdate_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrGraph.Tick
+    Private Sub tmrGraph_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrGraph.Tick
 
         If Not (IsNothing(CanChannels)) Then
 
@@ -52,9 +52,7 @@ Public Class Scope
 
                 ' A vertical segment from the last y to this y joins consecutive samples. PrevPos
                 ' must be updated only after drawing.
-                Dim pointy As Point = New Point(log_time, aCanChan.PrevPos)
-                Dim pointy2d2 As Point = New Point(log_time, y)
-                scope_gfx.DrawLine(aCanChan.Pen, pointy, pointy2d2)
+                scope_gfx.DrawLine(aCanChan.Pen, New Point(log_time, aCanChan.PrevPos), New Point(log_time, y))
                 aCanChan.PrevPos = y 'save the y for next time
 
 
@@ -101,14 +99,14 @@ Public Class Scope
         CanColors(10) = Color.Red
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Scope_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "CAN Scope 0.5 Alpha"
 
         SetupColors()
 
         ' Sizing the picture to the whole bitmap lets the panel scroll over all of it.
-        picGraph.Size = New Size(5000, 5000)
+        picGraph.Size = New Size(Scope_W, Scope_H)
 
 
         tmrGraph.Enabled = True
@@ -133,7 +131,7 @@ Public Class Scope
 
         Dim settingsForm As New Settings
 
-        settingsForm.NumericUpDown1.Value = CInt(tmrGraph.Interval)
+        settingsForm.NumericUpDown1.Value = tmrGraph.Interval
 
         settingsForm.ShowDialog(Me)
 
@@ -167,9 +165,9 @@ Public Class Scope
             End If
 
             ' For example, i 10, Interval 1 and 4 ms update gives 10 * 5 / 50 = 1.
-            Dim tempint As Double = i * (tmrGraph.Interval + UpdateSpeed.Milliseconds) / GridSize
+            Dim TimeLabel As Double = i * (tmrGraph.Interval + UpdateSpeed.Milliseconds) / GridSize
 
-            scope_gfx.DrawString(tempint, f, b, New Point(x, scopeImage.Height - 20)) 'write in the numbers
+            scope_gfx.DrawString(TimeLabel, f, b, New Point(x, scopeImage.Height - 20)) 'write in the numbers
         Next
 
         For i As Double = 0 To scopeImage.Height / GridSize
@@ -215,16 +213,16 @@ Public Class Scope
 
         ' TrackBar1 runs from -5000 to 5000, so the size runs from 10000 down to 0. Positive
         ' values shrink the image.
-        picGraph.Width = 5000 - TrackBar1.Value
-        picGraph.Height = 5000 - TrackBar1.Value
+        picGraph.Width = Scope_W - TrackBar1.Value
+        picGraph.Height = Scope_H - TrackBar1.Value
 
     End Sub
 
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
         ' Clicking the label restores the 1:1 size.
         TrackBar1.Value = 0
-        picGraph.Width = 5000 - TrackBar1.Value
-        picGraph.Height = 5000 - TrackBar1.Value
+        picGraph.Width = Scope_W - TrackBar1.Value
+        picGraph.Height = Scope_H - TrackBar1.Value
     End Sub
 
     Private Sub SaveFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveFileToolStripMenuItem.Click
@@ -249,7 +247,7 @@ Public Class Scope
     Private Sub picGraph_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picGraph.MouseMove
         ' Gives the value under the cursor at Scale 1, Offset 0 and zoom 0. e.Y is in stretched
         ' picture coordinates.
-        TipString = (5000 - e.Y)
+        TipString = (Scope_H - e.Y)
     End Sub
 
     Private Sub picGraph_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGraph.MouseHover
