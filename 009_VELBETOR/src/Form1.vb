@@ -46,7 +46,7 @@ Public Class Form1
         ' Without the spreadsheet, the button does nothing.
         If FileFound = True Then
             Dim rSearchRange As Microsoft.Office.Interop.Excel.Range = Nothing
-            Dim rFirstAddress As Microsoft.Office.Interop.Excel.Range = Nothing
+            Dim rFirstMatch As Microsoft.Office.Interop.Excel.Range = Nothing
             Dim StringToDisp As String = vbCrLf & vbCrLf & vbCrLf & vbCrLf
 
 
@@ -62,13 +62,11 @@ Public Class Form1
             ' Find and FindNext wrap around to the first match, so the loop stops when the first
             ' address comes back; without this check it never ends.
             Do Until rSearchRange Is Nothing
-                If rFirstAddress Is Nothing Then
-                    rFirstAddress = rSearchRange
-                ElseIf rSearchRange.Address() = rFirstAddress.Address() Then
+                If rFirstMatch Is Nothing Then
+                    rFirstMatch = rSearchRange
+                ElseIf rSearchRange.Address() = rFirstMatch.Address() Then
                     Exit Do
                 End If
-
-                Dim CurRow As Integer = rSearchRange.Row
 
 
                 ' These column numbers must match the layout of the "SPNs & PGNs" sheet.
@@ -108,9 +106,6 @@ Public Class Form1
 
                         ' Clearing the flag means each message is handled once per new update.
                         oMessage.UpdateDisplay = False
-
-                        Dim DataBytes As String() = {Hex(oMessage.Data(0)), Hex(oMessage.Data(1)), Hex(oMessage.Data(2)), Hex(oMessage.Data(3)),
-                                                     Hex(oMessage.Data(4)), Hex(oMessage.Data(5)), Hex(oMessage.Data(6)), Hex(oMessage.Data(7))}
 
                     End If
                 End If
