@@ -107,7 +107,7 @@ Public Class Form1
                     ListView1.Items.RemoveAt(0)
                 End If
                 ListView1.Update()
-                cListViewItems.Add(item, CAN_MSG.Tag, Nothing, Nothing)
+                cListViewItems.Add(item, CAN_MSG.Tag)
 
                 ' set lastItem to the ListIndex variable
                 ListIndex = item.Index
@@ -128,15 +128,9 @@ Public Class Form1
             Dim ok1(8) As Boolean
             Dim ok2(8) As Boolean
             Dim ok3(8) As Boolean
-            Dim ml(8) As Integer
-            Dim maxl(8) As Integer
 
-            Dim ms(8) As Integer
-            Dim maxs(8) As Integer
-
-            ' CANEnabled is Boolean, so this compares against False; frames are ignored while
-            ' stopped.
-            If (CANEnabled = 0) Then
+            ' Frames are ignored while stopped.
+            If Not CANEnabled Then
                 Exit Sub
             End If
 

@@ -727,14 +727,14 @@ Public Class Form2
         Try
             Dim filename As String
             filename = Nothing
-            Dim saveFileDialog1 As New OpenFileDialog()
+            Dim openFileDialog1 As New OpenFileDialog()
 
-            saveFileDialog1.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
-            saveFileDialog1.FilterIndex = 2
-            saveFileDialog1.RestoreDirectory = True
+            openFileDialog1.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
+            openFileDialog1.FilterIndex = 2
+            openFileDialog1.RestoreDirectory = True
 
-            If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                filename = saveFileDialog1.FileName
+            If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                filename = openFileDialog1.FileName
             Else
                 Return
             End If

@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports System.Collections.ObjectModel
 Imports JALLETOR.Interfaces
 
 Module Module1
